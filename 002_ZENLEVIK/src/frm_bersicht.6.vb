@@ -1,0 +1,592 @@
+Imports System.IO
+
+
+Partial Public Class frmÜbersicht
+    Inherits System.Windows.Forms.Form
+
+    ' CopyFromScreen-kopiert sind, auf ein Blatt Papier transferiert.
+
+    ' DIE DRUCKPROZEDUR:
+
+
+    Private Sub ProtokollImgDruck()
+
+        ' <<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<<< Speichern als Images / Druck >>>>>>>>>>>>>>>>>>>>>>>>>>>>>>>>
+        Dim ImgFormat As System.Drawing.Imaging.ImageFormat = System.Drawing.Imaging.ImageFormat.Jpeg
+
+        Dim sProbeName As String
+        Dim sNameEnde As String = ".jpg"
+
+        ' Zeichenfläche: das "auf A4 vergrößerte standard-Image vom Programm-Iconx!!!
+        Dim mBitmap As Image = My.Resources.mBitmap
+        ' Zeichenbereich ist hier hier mBitmap
+
+        sProbeName = pnlGesamt.Controls("pnlKanal" & DruckID).Controls("txtBezeichnung" & DruckID).Text
+
+        ' The cases must match the GrafikFormat text exactly. Any other value keeps JPEG and
+        ' ".jpg".
+        Select Case My.Settings.GrafikFormat
+            Case "Bitmap (*.bmp)"
+                ImgFormat = System.Drawing.Imaging.ImageFormat.Bmp
+                sNameEnde = ".bmp"
+            Case "Enhanced Metafile Format (*.emf)"
+                ImgFormat = System.Drawing.Imaging.ImageFormat.Emf
+                sNameEnde = ".emf"
+            Case "Graphics Interchange Format (*.gif)"
+                ImgFormat = System.Drawing.Imaging.ImageFormat.Gif
+                sNameEnde = ".gif"
+            Case "Joint Photographic Experts Group (*.jpg)"
+                ImgFormat = System.Drawing.Imaging.ImageFormat.Jpeg
+                sNameEnde = ".jpg"
+            Case "W3C Portable Network Graphics (*.png)"
+                ImgFormat = System.Drawing.Imaging.ImageFormat.Png
+                sNameEnde = ".png"
+            Case "Tagged Image File Format (*.tiff)"
+                ImgFormat = System.Drawing.Imaging.ImageFormat.Tiff
+                sNameEnde = ".tiff"
+            Case "Windows metafile (*.wmf)"
+                ImgFormat = System.Drawing.Imaging.ImageFormat.Wmf
+                sNameEnde = ".wmf"
+        End Select
+
+
+        ' 1a. Image auf A4 vergrößern:      a. durch Kopie vom standard-ProgrammIcon (ÜBER mBitmap!)
+        Dim dfButton = New Bitmap(mBitmap, CInt(1120), CInt(760))
+        ' The white fill covers 1280 x 1024, larger than the 1120 x 760 bitmap. The excess is
+        ' clipped, so the whole image turns white.
+        Dim dfG = Graphics.FromImage(dfButton)
+        ' ...und auf weiß schalten, sonst wird's schwarz!
+        dfG.FillRectangle(Brushes.White, 0, 0, 1280, 1024)
+
+
+        ' 1b. frisch zeichnen (jeweils neu machen müssen!)
+        starteProtokollDruck()
+
+        ' 2. zu druckendes File (Bild) definieren: irgendwelche Infos noch nötig? = NEIN!
+        Dim sPfad As String = My.Settings.SpeicherPfad & "\" & sProbeName & "_P" & sNameEnde
+
+        ' <<<Bildname ist vielleicht pro Kanal nur 1 x pro Tag möglich!>>>
+        If File.Exists(sPfad) Then      ' neue Datei mit "_1" am Ende => wenn Datei bereits vorhanden?!
+            ' If "<name>_P" already exists, "<name>_1" is used, dropping the "_P". An existing
+            ' "<name>_1" file is then replaced by the save.
+            sPfad = My.Settings.SpeicherPfad & "\" & sProbeName & "_1" & sNameEnde
+        End If
+
+
+        ' 3. das Bild speichern
+        Try
+            dfButton.Save(sPfad, ImgFormat)
+
+        Catch ex As Exception
+            MessageBox.Show(My.Resources.VerlImgSaveErrorText, My.Resources.VerlImgSaveErrorCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+        ' Disposed whether or not the save failed, since the Catch does not leave the method.
+        dfG.Dispose()               ' und alles, was wir als Image-Bereich gebraucht hatten, haben wir wieder 
+        dfButton.Dispose()          ' aufgeräumt, weil wir es im PrintDocument nicht mehr benötigen!
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Prints one report page. With no printer in the settings, the user picks one. Cancelling
+    ''' shows an error and prints nothing.
+    ''' </summary>
+    Sub starteProtokollDruck()          ' aufs Protokoll 
+
+        Dim okG = Me.CreateGraphics         ' Graphic wird als EigenschaftsVariable des Moduls bekanntgemacht.
+        Dim dfDrucker As String = My.Settings.Drucker       ' falls neuer Drucker zugewiesen wurde über geänderte Settings
+        ' durch Kopieren auf Zwischenspeicher entsteht von vorherigem Bild: eins, bei dem der Inhalt leer ist!!!
+
+        Dim mPrint = New Printing.PrintDocument
+
+        ' Or evaluates both sides. Comparing Nothing with "" is True for strings in VB, so a
+        ' missing setting does not throw here.
+        If IsNothing(dfDrucker) Or dfDrucker = "" Then
+            If dlgDrucken.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                ' The chosen printer is used for this print only and is not written back to the
+                ' settings.
+                dfDrucker = dlgDrucken.PrinterSettings.PrinterName
+            Else
+                MessageBox.Show(My.Resources.VerlDLGDruckenText, My.Resources.VerlDLGDruckenCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+        End If
+
+
+        With mPrint
+            .PrinterSettings.PrinterName = dfDrucker          ' 1. Druckernamen einsetzen
+            ' The document name takes the sample name from KanalZeiger, while the page body uses
+            ' DruckID.
+            .DocumentName = My.Resources.ÜSichtProtPrüfprotokoll & " - " & My.Settings.ProbenName(KanalZeiger)                ' Kanal mit Probenname!: Document-Name!
+            .DefaultPageSettings.Landscape = False              ' LandscapeModus ist immer False
+            ' A new PrintDocument is created on every call, so the handler is never attached
+            ' twice.
+            AddHandler .PrintPage, AddressOf DruckProtokoll     ' 3. DruckHandler für eigene Methode schaffen
+        End With
+
+        mPrint.Print()                                      ' 4. Druck losschicken!
+
+    End Sub
+
+
+    ''' <summary>
+    ''' HasMorePages is left False, so exactly one page is printed.
+    ''' </summary>
+    Private Sub DruckProtokoll(ByVal obj As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        ZeichneProtokoll(e.Graphics)
+        ' ----------------------------------------------------------------------------------------------------------------------------
+        ' Ereignisprozedur:  Draw-Prozedur, die bei "Print" automatisch aufgerufen wird: "DruckProtkoll(...)"
+
+        ' EreignisDefinitions-Prozedur für das PrintDocument-Objekt, das mPrint heißt, und in SubRoutine "starteProtokollDruck()"
+        ' vorproduziert wurde!
+
+        ' Ereignisprozedur wird so aufgerufen:
+        ' 3. DruckHandler für eigene Methode schaffen:    (siehe oben in "starteProtokollDruck")
+        ' ----------------------------------------------------------------------------------------------------------------------------
+    End Sub
+
+
+    ''' <summary>
+    ''' Draws the report page. Coordinates are millimetres on an A4 page, 210 mm wide. The left
+    ''' column sits at 20, the value column at 105 (mid-page), and right-aligned text ends at 185,
+    ''' 25 mm from the right edge.
+    ''' </summary>
+    Private Sub ZeichneProtokoll(ByVal g As Graphics)
+
+        ' Must be set before the first DrawString, otherwise all numbers below would be read in
+        ' the default unit.
+        g.PageUnit = GraphicsUnit.Millimeter
+
+        ' Font sizes are points whatever PageUnit is. Labels use ft2 (Courier), values use ft
+        ' (Arial).
+        Dim ft As New Font("Arial", 9)
+        Dim ft2 As New Font("Courier New", 11)
+        Dim wbrSchwarz As New SolidBrush(Color.Black)
+        Dim Prefix As String = "Musterfirma Messtechnik AG"
+        Dim sf As New StringFormat()
+
+        Dim Left As Integer = 20
+        Dim xEinzug As Integer = 105
+
+
+        ' =======================================================================================================
+        '                               Draw.....(Brush, font, position, format)
+        ' siehe: MSDN-Library "Vorgehensweise: Ausgeben von Formatierten Text"
+
+
+        ' Firmenzeile links oben
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        sf.Alignment = StringAlignment.Near
+        g.DrawString(Prefix, ft, wbrSchwarz, Left, 15, sf)
+
+        ' Firmenzeile rechts oben
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        Prefix = "Rottegrad-Messsystem RM 82"
+        sf.Alignment = StringAlignment.Far
+        ' With Far alignment and a point instead of a rectangle, the text ends at x = 185.
+        g.DrawString(Prefix, ft, wbrSchwarz, 185, 15, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+
+        ' Überschrift Prüfprotokoll Rottegradbestimmung:
+        ' ------------------------------------------------------------------------------------------------------------------
+        ft = New Font("Arial", 18)
+        Prefix = My.Resources.ÜSichtProtPrüfprotokoll
+        sf.Alignment = StringAlignment.Center
+        ' Centre alignment at x = 105 puts the heading in the middle of the 210 mm page.
+        g.DrawString(Prefix, ft, wbrSchwarz, 105, 27, sf)
+
+        Prefix = My.Resources.ÜSichtProtRottegradbestimmung
+        g.DrawString(Prefix, ft, wbrSchwarz, 105, 36, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ft = New Font("Arial", 13)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 1.       Prüfmittel       RottegradMesssystem RM 82          
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        sf.Alignment = StringAlignment.Near               ' linksbündig ausgerichtet
+
+        Prefix = My.Resources.ÜSichtProtPrüfmittel               ' Prüfmittel:
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 54, sf)
+
+        Prefix = "RottegradMesssystem RM 82"         ' RottegradMesssystem RM 82
+        ' Values sit 1 mm above their label, 53 against 54. Keep this offset when moving a row.
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 53, sf)
+
+        Prefix = My.Resources.ÜSichtProtHersteller               ' Hersteller:
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 60, sf)
+
+        Prefix = "Musterfirma Messtechnik AG"         ' Hersteller-Info
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 59, sf)
+
+        Prefix = My.Resources.ÜSichtProtSeriennummer               ' Seriennummer
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 66, sf)
+
+        Prefix = My.Settings.SerienNummer
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 65, sf)
+
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 2.       Messfühler-Nr. | Messkanal
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        Prefix = My.Resources.ÜSichtProtMessfühler & "-" & My.Resources.ÜSichtProtNr & " | " & My.Resources.ÜSichtProtMesskanal
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 72, sf)
+        ' Nothing gives a dotted line, an empty entry gives "./. | " plus channel, anything else
+        ' gives number plus channel. The channel text is joined to the number without a space.
+        If IsNothing(My.Settings.MessFühlerNr(DruckID)) Then
+            Prefix = ".........................................."
+        ElseIf My.Settings.MessFühlerNr(DruckID) = "" Then
+            Prefix = "./. | " & My.Resources.ÜSichtProtKanal & DruckID
+        Else
+            Prefix = My.Settings.MessFühlerNr(DruckID) & " | " & My.Resources.ÜSichtProtKanal & DruckID
+        End If
+
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 71, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 3.       verantw. Prüfer: .................             Glas               
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        Prefix = My.Resources.ÜSichtProtverantwPrüfer                    ' verantw. Prüfer:         Glas
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 83, sf)
+
+        Prefix = ".........................................."
+        ' In VB, Nothing <> "" is False, so a missing entry also leaves the dotted line.
+        If My.Settings.VerantwPrüfer(DruckID) <> "" Then
+            Prefix = My.Settings.VerantwPrüfer(DruckID)
+        End If
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 82, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 5.       Auftrags Nummer: ........                      017        
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtAuftrNummer
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 89, sf)
+
+        Prefix = ".........................................."
+        If My.Settings.AuftragsNummer(DruckID) <> "" Then
+            Prefix = My.Settings.AuftragsNummer(DruckID)
+        End If
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 88, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 6.       Probenahme: ........                      ??????????       
+        ' ...............time...................
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtProbenahme
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 95, sf)
+
+        Prefix = ".........................................."
+        If My.Settings.ProbeNahme(DruckID) <> "" Then
+            Prefix = My.Settings.ProbeNahme(DruckID)
+        End If
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 94, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 7.       Probeneingang: ........                          ??????????       
+        ' .............time...................
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtProbeneingang
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 101, sf)
+
+        Prefix = ".........................................."
+        If My.Settings.ProbenEingang(DruckID) <> "" Then
+            Prefix = My.Settings.ProbenEingang(DruckID)
+        End If
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 100, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 8.       Probenbezeichnung:                     Abfall-MA-Versuch H2O-Fugel       -mit Zusätzen ......
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtProbenbezeichnung
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 115, sf)
+
+        Prefix = My.Settings.ProbenName(DruckID)
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 114, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 9.       Start MW-Aufnahme:       ...........................          ??????????       
+        ' ..................13. 08. 2010 ...........          14:00 ..........
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtStartMWAufn
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 123, sf)
+
+        Prefix = "./."
+        If My.Settings.ProbenEnde(DruckID) <> "" Then
+            ' The start is derived as the stored end minus 10 days, e.g. an end on day 20 at 14:00
+            ' gives day 10 at 14:00. CDate and the date-to-text conversion both follow the current
+            ' culture.
+            Prefix = CDate(My.Settings.ProbenEnde(DruckID)).AddDays(-10)
+        End If
+
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 122, sf)
+
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 10.       Ende MW-Aufnahme:       ...........................          ??????????       
+        ' ..................13. 08. 2010 ...........          14:00 ..........
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtEndeMWAufn
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 131, sf)
+
+        Prefix = "./."
+        If My.Settings.ProbenAbschlussZeit(DruckID) <> "" Then
+            ' An empty entry keeps "./."; anything else must parse as a date in the current
+            ' culture.
+            Prefix = CDate(My.Settings.ProbenAbschlussZeit(DruckID))
+        End If
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 130, sf)
+
+        Prefix = My.Settings.ProbenAbschlussGrund(DruckID)          ' Grund Abschluß
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 138, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 11.       Max. Temp:       ..................         ??????°C       
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtMaxTemp
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 151, sf)
+
+        Prefix = My.Settings.MaxTemp(DruckID) & "°C"
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 150, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 12.       Max. erreicht nach ----- ..........          Tagen ??? Stunden       
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtErreichtnach
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 159, sf)
+
+        ' Time from the derived start to the peak, e.g. start day 10 14:00 and peak day 13 20:30
+        ' give 3 d, 6 h + 30 min. There is no empty check here, so an empty or unparsable
+        ' MaxZeitPunkt or ProbenEnde makes CDate throw and the page is not finished.
+        Dim MaxZeit As TimeSpan = CDate(My.Settings.MaxZeitPunkt(DruckID)) - CDate(My.Settings.ProbenEnde(DruckID)).AddDays(-10)
+
+        ' Only the days, hours and minutes components are shown, and seconds are dropped. A peak
+        ' before the start gives negative parts.
+        Prefix = MaxZeit.Days & " d, "
+        Prefix = Prefix & MaxZeit.Hours & " h + "
+        Prefix = Prefix & MaxZeit.Minutes & " min."
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 158, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' 13.       Ergebnis:                                        Rottegrad ?? (unter Berücksichtigung Umgebungstemperatur)
+        ' ------------------------------------------------------------------------------------------------------------------
+        Prefix = My.Resources.ÜSichtProtErgebnis
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 173, sf)
+
+        ft = New Font("Arial", 16, FontStyle.Bold)
+        ' CDec parses MaxTemp with the current culture's decimal separator and throws on an empty
+        ' entry.
+        Prefix = My.Resources.ÜSichtProtRottegrad & " " & RotteGrad(CDec(My.Settings.MaxTemp(DruckID)))
+
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 170, sf)
+
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ft = New Font("Arial", 12)
+        Prefix = My.Resources.ÜSichtProtSpeicherpfad
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 187, sf)
+
+        ft = New Font("Arial", 11, FontStyle.Regular)
+        ' The path is built from the sample name only and is not checked for existence.
+        Prefix = My.Settings.SpeicherPfad & "\" & My.Settings.ProbenName(DruckID) & ".xls"
+        ' Excel-Datei anspr.
+        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 187, sf)
+
+        ft = New Font("Arial", 13)
+        Prefix = My.Resources.ÜSichtProtOrt & " .................."          ' Ort für eigene Eintragung
+        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 203, sf)
+
+        ' The short date of the current culture at drawing time, not a measurement date.
+        Prefix = My.Resources.ÜSichtProtDatum & " " & Format(Now, "d")      ' Datum von heute
+        g.DrawString(Prefix, ft2, wbrSchwarz, xEinzug, 203, sf)
+
+        sf.Alignment = StringAlignment.Center
+        Prefix = ".........................."                                  ' Unterschriftsfeld
+        g.DrawString(Prefix, ft2, wbrSchwarz, 75, 225, sf)
+
+        Prefix = My.Resources.ÜSichtProtUnterschrift
+        g.DrawString(Prefix, ft2, wbrSchwarz, 75, 230, sf)
+
+        ft = New Font("Arial", 9)
+
+
+        ' <<<<<<<
+        '----------------------------------------------------------
+        ' Logo-Icon soll vorhanden sein!!!
+        Dim mImage As Image = My.Resources.UE_Logo
+        ' Logo box of 16 x 10 mm at x 20, y 250.
+        Dim mRectangle = New Rectangle(Left, 250, 16, 10)   'Position x/ Position y, Breite, Höhe
+
+        g.DrawImage(mImage, mRectangle)
+        ' <<<<<<<
+        '----------------------------------------------------------
+
+
+        sf.Alignment = StringAlignment.Far                  ' "rechtsbündig"  
+
+        ' Firmenzeile rechts unten
+        Prefix = "Musterfirma Messtechnik AG"
+        ' The footer lines are right-aligned at x = 185, about 4 mm apart.
+        g.DrawString(Prefix, ft, wbrSchwarz, 185, 245, sf)  ' Firma unten am Ende des Textes
+        Prefix = "Ingenieurgesellschaft"
+        g.DrawString(Prefix, ft, wbrSchwarz, 185, 249, sf)
+        Prefix = "Musterstraße 1"
+        g.DrawString(Prefix, ft, wbrSchwarz, 185, 252, sf)
+        Prefix = "D-00000 MUSTERSTADT"
+        g.DrawString(Prefix, ft, wbrSchwarz, 185, 256, sf)
+        Prefix = "http://www.musterfirma.example/"                  ' Information unten am Seitenende
+        g.DrawString(Prefix, ft, wbrSchwarz, 185, 264, sf)
+
+
+        ' Fusszeile mit "Prüfprotokoll"
+        ' ------------------------------------------------------------------------------------------------------------------
+        sf.Alignment = StringAlignment.Near               ' linksbündig ausgerichtet
+        Prefix = "Prüfprotokoll Rottegradbestimmung"
+        g.DrawString(Prefix, ft, wbrSchwarz, Left, 275, sf)
+
+        sf.Alignment = StringAlignment.Far                  ' wieder "rechtsbündig"  
+        ' The total follows AusdruckAmEnde; this routine itself draws only this one page.
+        Prefix = "Seite 1 von " & IIf(My.Settings.AusdruckAmEnde, "2", "1")
+        g.DrawString(Prefix, ft, wbrSchwarz, 185, 275, sf)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    End Sub
+
+    ''' <summary>
+    ''' Renders the same page as the printout into a 760 x 1075 bitmap and saves it as BMP, whatever
+    ''' GrafikFormat says.
+    ''' </summary>
+    Private Sub ProtokollImage()
+        ' ------------------------------------------------------------------------------------------------------------------
+        'Button zum Speichern als image!
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' New Graphic as Image for REAL Screenimage!!!
+        ' 1. Zeichenfläche??? Zeichenbereich, der auf Grafikfenster abgebildet werden soll:
+
+        Dim ImgFormat As System.Drawing.Imaging.ImageFormat = Imaging.ImageFormat.Bmp       ' d.h. das Image ist immer aus 
+        Dim sNameEnde As String = ".bmp"
+
+        Dim Button = New Bitmap(mImage, 760, 1075)
+        ' ZeichneProtokoll switches this Graphics to millimetres, so the page scale follows the
+        ' bitmap's resolution.
+        Dim G = Graphics.FromImage(Button)
+
+        ' ...und auf weiß schalten, sonst wird's schwarz!
+        G.FillRectangle(Brushes.White, 0, 0, 760, 1075)
+
+        '----------------------------------------------------------
+        ' 2. Graphic in G nun zeichnen
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        ZeichneProtokoll(G)
+
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' ------------------------------------------------------------------------------------------------------------------
+        ' ------------------------------------------------------------------------------------------------------------------
+
+        Dim sProbeName As String = "Protokoll"
+
+        ' A fixed name, so each save replaces the previous Protokoll.bmp in the save folder.
+        Dim sPfad As String = My.Settings.SpeicherPfad & "\" & sProbeName & sNameEnde
+
+        Try
+            Button.Save(sPfad, ImgFormat)
+            MessageBox.Show("""" _
+                            & sProbeName & sNameEnde _
+                            & My.Resources.VerlImgSavedText1 _
+                            & vbCrLf _
+                & vbCrLf & """" & My.Settings.SpeicherPfad & """" _
+                & vbCrLf _
+                & vbCrLf & My.Resources.VerlImgSavedText2, My.Resources.VerlImgSavedCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+
+        Catch ex As Exception
+            MessageBox.Show(My.Resources.VerlImgSaveErrorText, My.Resources.VerlImgSaveErrorCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+
+        ' Runs after either branch, so the bitmap is freed even when saving failed.
+        G.Dispose()
+        Button.Dispose()
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' Always channel 1 from this button.
+        DruckID = 1
+        ProtokollImgDruck()     ' seit VB.Net 2010
+    End Sub
+
+    ''' <summary>
+    ''' Shift+double-click arms edit mode and turns the heading red. A later Ctrl+double-click asks
+    ''' for a channel and rewrites its settings. ModifierKeys must equal the key exactly, so Shift
+    ''' or Ctrl combined with another modifier does nothing.
+    ''' </summary>
+    Private Sub picUELogo_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picUELogo.DoubleClick
+
+        If Control.ModifierKeys = Keys.Shift Then
+            ändereSettings = True
+            lblÜberschrift.ForeColor = Color.Red
+        End If
+
+        If Not ändereSettings Then Exit Sub
+
+        If Control.ModifierKeys = Keys.Control Then
+
+            Dim DatenZeile As String
+            DatenZeile = InputBox("An welchem Messkanal müssen die Daten aktualisiert werden?")
+            ' One retry, then the edit is cancelled.
+            If Not IsNumeric(DatenZeile) Then
+                DatenZeile = InputBox("Bitte nur die Ziffer für den betreffenden Messkanal eingeben.")
+            End If
+
+            If Not IsNumeric(DatenZeile) Then      ' Fehlermeldung: no-numeric!!!
+                MessageBox.Show("Falsche Eingabe! Die manuelle Anpassung wird abgebrochen.")
+                lblÜberschrift.ForeColor = Color.FromKnownColor(KnownColor.ControlText)
+                Exit Sub                    ' Kanalauswahl steht also außer Diskussion!
+            End If
+
+            ' CInt rounds halves to even, so "2.5" selects channel 2. The number is not
+            ' range-checked against the settings collections, and an out-of-range index throws.
+            DatenZeile = CInt(DatenZeile)
+
+            ' Cancelling an InputBox returns "", which is stored as given.
+            My.Settings.ProbenName(CInt(DatenZeile)) = InputBox("Geben Sie bitte die Bezeichnung für die Probe an Kanal " & DatenZeile & " ein.")
+            My.Settings.ProbenEnde(CInt(DatenZeile)) = InputBox("Geben Sie bitte den Startzeitpunkt für die Messwertaufnahme an Kanal " & DatenZeile & " im Format ""TT.MM.JJJJ hh:mm"" ein.")
+            ' An empty or non-numeric answer makes CInt throw, so Save below is not reached.
+            My.Settings.AktiveKanäle = CInt(InputBox("Wieviele Kanäle sind aktuell aktiv? Bitte geben Sie nur die entsprechende Ziffer ein."))
+
+            My.Settings.Save()
+            ändereSettings = False
+            lblÜberschrift.ForeColor = Color.FromKnownColor(KnownColor.ControlText)
+
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,81 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class frmÜbersicht
+    Inherits System.Windows.Forms.Form
+
+#Region "Formular- und Steuerelement-Deklarationen"
+
+    ''' <summary>
+    ''' The Windows Forms designer keeps this container. Components that are created with it are
+    ''' disposed with it, so a component added by hand outside the designer is not released through
+    ''' it.
+    ''' </summary>
+    Private components As System.ComponentModel.IContainer
+
+#Region "Kanalübersicht"
+
+#Region "Kanal-Panel und Elemente"
+
+    Friend WithEvents lblMaxGrad7 As System.Windows.Forms.Label
+    Friend WithEvents lblBezeichnung7 As System.Windows.Forms.Label
+    Friend WithEvents txtBezeichnung7 As System.Windows.Forms.TextBox
+    Friend WithEvents btnStart7 As System.Windows.Forms.Button
+    Friend WithEvents lblRestHMin7 As System.Windows.Forms.Label
+    Friend WithEvents lblRestTage7 As System.Windows.Forms.Label
+    Friend WithEvents txtRestHMin7 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRestZeit7 As System.Windows.Forms.Label
+    Friend WithEvents txtRestTage7 As System.Windows.Forms.TextBox
+    Friend WithEvents lblvorrRG7 As System.Windows.Forms.Label
+    Friend WithEvents txtvorrRG7 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMaxTemp7 As System.Windows.Forms.Label
+    Friend WithEvents txtMaxTemp7 As System.Windows.Forms.TextBox
+    Friend WithEvents lblKanal7 As System.Windows.Forms.Label
+    Friend WithEvents lblAktTemp7 As System.Windows.Forms.Label
+    Friend WithEvents txtAktTemp7 As System.Windows.Forms.TextBox
+
+    Friend WithEvents pnlKanal1 As System.Windows.Forms.Panel
+    Friend WithEvents lblAlarm1 As System.Windows.Forms.Label
+    Friend WithEvents lblBezeichnung1 As System.Windows.Forms.Label
+    Friend WithEvents txtBezeichnung1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblAktGrad1 As System.Windows.Forms.Label
+    Friend WithEvents lblMaxGrad1 As System.Windows.Forms.Label
+    Friend WithEvents btnStart1 As System.Windows.Forms.Button
+    Friend WithEvents lblRestHMin1 As System.Windows.Forms.Label
+    Friend WithEvents lblRestTage1 As System.Windows.Forms.Label
+    Friend WithEvents txtRestHMin1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblRestZeit1 As System.Windows.Forms.Label
+    Friend WithEvents txtRestTage1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblvorrRG1 As System.Windows.Forms.Label
+    Friend WithEvents txtvorrRG1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblMaxTemp1 As System.Windows.Forms.Label
+    Friend WithEvents txtMaxTemp1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblKanal1 As System.Windows.Forms.Label
+    Friend WithEvents lblAktTemp1 As System.Windows.Forms.Label
+    Friend WithEvents txtAktTemp1 As System.Windows.Forms.TextBox
+
+    ''' <summary>
+    ''' These short type names resolve only through an import of System.Windows.Forms. The fields
+    ''' above spell the namespace out in full.
+    ''' </summary>
+    Friend WithEvents pnlStatus As Panel
+    Friend WithEvents txtAktuell As TextBox
+    Friend WithEvents txtZuletztGespeichert As TextBox
+    Friend WithEvents txtUhrZeit As TextBox
+    Friend WithEvents lblUhrzeit As Label
+    Friend WithEvents lblZuletztGespeichert As Label
+    Friend WithEvents lblHinweise As Label
+#End Region
+#End Region
+#End Region
+
+    ''' <summary>
+    ''' These two flags are Public, so code outside this form can also set them.
+    ''' </summary>
+    Public geLesen As Boolean
+    Public geSpeichert As Boolean
+    ''' <summary>
+    ''' Short holds only -32768 to 32767. With integer overflow checks on, which is the Visual Basic
+    ''' default, arithmetic past that range throws an OverflowException instead of wrapping.
+    ''' </summary>
+    Private KanalNummer As Short
+    Private DruckID As Short
+End Class
