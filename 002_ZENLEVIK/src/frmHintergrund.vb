@@ -110,7 +110,7 @@ Public Class frmHintergrund
         Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoaming)
         Dim config2 As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 
-        My.Settings.UserConfig = config2.FilePath.Remove(config2.FilePath.LastIndexOf("\"))
+        My.Settings.UserConfig = config2.FilePath.Remove(config2.FilePath.LastIndexOf(IO.Path.DirectorySeparatorChar))
 
         If My.Settings.Sprache <> "" Then
 
@@ -230,8 +230,8 @@ Public Class frmHintergrund
     Public Sub Pfade()
 
         'Prüfen, ob SpeicherPfad und SpeicherDatei existiert
-        My.Settings.SpeicherPfad = "C:\ZENLEVIK\" & Year(Today)
-        If My.Settings.AnwendungsTitel <> "" Then My.Settings.SpeicherPfad = "C:\ZENLEVIK\" & My.Settings.AnwendungsTitel & "\" & Year(Today)
+        My.Settings.SpeicherPfad = "\ZENLEVIK\" & Year(Today)
+        If My.Settings.AnwendungsTitel <> "" Then My.Settings.SpeicherPfad = "\ZENLEVIK\" & My.Settings.AnwendungsTitel & "\" & Year(Today)
 
         My.Settings.Save()
 

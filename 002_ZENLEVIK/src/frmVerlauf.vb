@@ -467,7 +467,8 @@ Public Class frmVerlauf
         Dim pdfPage As PdfSharp.Pdf.PdfPage = pdfDoc.AddPage()
         pdfPage.Orientation = PdfSharp.PageOrientation.Landscape
         Dim xgr As PdfSharp.Drawing.XGraphics = PdfSharp.Drawing.XGraphics.FromPdfPage(pdfPage)
-        xgr.DrawImage(CType(My.Computer.Clipboard.GetImage(), PdfSharp.Drawing.XImage), 56, 62, 720, 463)
+        Dim bildStrom As New MemoryStream : My.Computer.Clipboard.GetImage().Save(bildStrom, Imaging.ImageFormat.Png) : bildStrom.Position = 0
+        xgr.DrawImage(PdfSharp.Drawing.XImage.FromStream(bildStrom), 56, 62, 720, 463)
         Try
             ' The PDF is saved next to the data file and named after the part of the file name
             ' before the first dot.
