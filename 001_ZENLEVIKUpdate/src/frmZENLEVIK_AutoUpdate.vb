@@ -71,6 +71,7 @@ Public Class frmZENLEVIK_AutoUpdate
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, pfad & "ZENLEVIK.exe")
                 End Try
+                System.IO.File.WriteAllText(pfad & "update.txt", Now.ToString)
                 p = New Process
                 p.StartInfo.FileName = pfad & "ZENLEVIK.exe"
 

@@ -80,10 +80,10 @@ Module Globale
         ' Hinweis: ist der Assembly-Name nicht identisch zum Exe-Namen, muss die Prozedur angepasst werden!
         If iStart = -1 Then
             iStart = sText.IndexOf("asmv1:assemblyIdentity name=""ZENLEVIK.exe"" version=")
-            ' The match text puts the closing quote of name="ZENLEVIK.exe" at index 37 and "version"
-            ' at 39. An offset of 40 moves the quote search past the name's quotes. A different
+            ' The match text puts the closing quote of name="ZENLEVIK.exe" at index 41 and "version"
+            ' at 43. An offset of 42 moves the quote search past the name's quotes. A different
             ' exe name changes these lengths.
-            iOffset = 40
+            iOffset = 42
         End If
 
         If iStart = -1 Then

@@ -303,7 +303,7 @@ Public Class frmHintergrund
         'Explorer mit aktuellem Datenpfad öffnen
 
         Dim procStartInfo As New ProcessStartInfo()
-        procStartInfo.Arguments = "/n,/e," & My.Settings.SpeicherPfad & ""
+        procStartInfo.Arguments = "/n,/e,""" & My.Settings.SpeicherPfad & """"
         procStartInfo.FileName = "explorer.exe"
 
         Process.Start(procStartInfo)
@@ -611,12 +611,12 @@ Public Class frmHintergrund
 
         Try
 
-            Dim manifest As String = inet.DownloadString("https://updates.example/ZENLEVIK_upd/ZENLEVIK.exe.manifest")
+            Dim manifest As String = inet.DownloadString(My.Settings.UpdateServer & "ZENLEVIK.exe.manifest")
 
             Dim position As Integer = manifest.IndexOf("asmv1:assemblyIdentity version=")
 
             If position = -1 Then
-                position = manifest.IndexOf("asmv1:assemblyIdentity name=""ZENLEVIK.exe"" version=") + 40
+                position = manifest.IndexOf("asmv1:assemblyIdentity name=""ZENLEVIK.exe"" version=") + 42
             End If
 
             Dim start As Integer = manifest.IndexOf("""", position)
@@ -633,7 +633,7 @@ Public Class frmHintergrund
                     If Val(Split(aktVersion, ".")(2)) < Val(Split(neueVersion, ".")(2)) Then
                         UpDateNow()
                     ElseIf Val(Split(aktVersion, ".")(2)) = Val(Split(neueVersion, ".")(2)) Then
-                        If Val(Split(aktVersion, ".")(0)) < Val(Split(neueVersion, ".")(0)) Then
+                        If Val(Split(aktVersion, ".")(3)) < Val(Split(neueVersion, ".")(3)) Then
                             UpDateNow()
                         End If
 
@@ -655,14 +655,14 @@ Public Class frmHintergrund
         updateProzess = True
 
         Try
-            Dim URL As String = "https://updates.example/ZENLEVIK_upd/ZENLEVIK.exe"
+            Dim URL As String = My.Settings.UpdateServer & "ZENLEVIK.exe"
 
             Dim DestinationPath As String = My.Application.Info.DirectoryPath & "\upd\[Update]ZENLEVIK.exe"
             If File.Exists(DestinationPath) Then File.Delete(DestinationPath)
             'aktualisiertesExe kopieren (kann nicht verschoben werden, da geöffnet)
             My.Computer.Network.DownloadFile(URL, DestinationPath)
 
-            URL = "https://updates.example/ZENLEVIK_upd/ZENLEVIK.exe.manifest"
+            URL = My.Settings.UpdateServer & "ZENLEVIK.exe.manifest"
             DestinationPath = My.Application.Info.DirectoryPath & "\upd\[Update]ZENLEVIK.exe.manifest"
 
             If File.Exists(DestinationPath) Then File.Delete(DestinationPath)
@@ -689,7 +689,7 @@ Public Class frmHintergrund
 
         Try
 
-            Const akonto As String = "https://updates.example/ZENLEVIK_upd/version.txt"
+            Dim akonto As String = My.Settings.UpdateServer & "version.txt"
 
             If GetFileRequest(akonto, aktVersion) = True Then 'wenn die Version auf dem Server abweicht
 

@@ -122,7 +122,7 @@ Public Class frmSpezial
     Private Sub btnÖffnePfad_Click(sender As System.Object, e As System.EventArgs) Handles btnÖffnePfad.Click
         Dim processInfo As ProcessStartInfo = New ProcessStartInfo
         ' /n,/e opens a new Explorer window showing the stored path.
-        processInfo.Arguments = "/n,/e," & My.Settings.UserConfig & ""
+        processInfo.Arguments = "/n,/e,""" & My.Settings.UserConfig & """"
         processInfo.FileName = "explorer.exe"
         Process.Start(processInfo)
     End Sub
