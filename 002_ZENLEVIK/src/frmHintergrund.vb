@@ -67,7 +67,7 @@ Public Class frmHintergrund
 
         'Noch laufende Updates (Programm/ HyperTerminal schließen.)
         Dim ÜP As Process
-        For Each ÜP In Process.GetProcesses()
+        For Each ÜP In Process.GetProcessesByName("ZENLEVIK_Update")
             If ÜP.ProcessName = "ZENLEVIK_Update" Then
                 ÜP.Kill()
             End If
@@ -272,7 +272,9 @@ Public Class frmHintergrund
         KanalZeiger = 0
 
         'Neue Datei erstellen:
-        frmNeu.ShowDialog()
+        Dim neu As New frmNeu
+        neu.ShowDialog()
+        neu.Dispose()
 
     End Sub
 

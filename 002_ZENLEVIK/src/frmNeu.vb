@@ -6,10 +6,6 @@ Public Class frmNeu
     Private geladen As Boolean = False
     Private AnzZeichen As Short
 
-    Private Sub frmNeu_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Me.Dispose(True)
-    End Sub
-
     Private Sub frmNeu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ID = KanalZeiger
         ' On a direct start the channel is fixed, so the choice is locked.

@@ -93,7 +93,7 @@ Partial Public Class frmÜbersicht
                 For Each KindControl As Control In einControl.Controls
                     ' Children whose names start with these prefixes get no handler; every other
                     ' child, and the panel itself, routes double-clicks to KanalDoppelClick.
-                    If KindControl.Name.StartsWith("btn") Or KindControl.Name.StartsWith("LblAlarm") Then
+                    If KindControl.Name.StartsWith("btn") Or KindControl.Name.StartsWith("lblAlarm") Then
                     Else
                         AddHandler KindControl.DoubleClick, AddressOf KanalDoppelClick
                     End If

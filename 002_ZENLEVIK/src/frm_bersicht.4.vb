@@ -288,7 +288,8 @@ Partial Public Class frmÜbersicht
                                     My.Settings.Save()
                                 End If
                             End If
-                        ElseIf AbleseWert(iCounter) > 60 And My.Settings.RG1Abbruch Then
+                        End If
+                        If AbleseWert(iCounter) > 60 And My.Settings.RG1Abbruch Then
                             ' Messung abbrechen wenn Temperatur > 60°C
                             abSchluss(iCounter)     'Kanal ist Inaktiv
                             txtAktuell.Text = ÜSichtTXTAktuellText31 & My.Settings.ProbenName(iCounter) & _
@@ -324,7 +325,7 @@ Partial Public Class frmÜbersicht
         'und wieder zurück gewechselt werden. Da der gelbe Text schlecht lesbar ist, wird beim Leeren der Text
         'bzw. beim anhalten einfach das Ausrufezeichen in rot hergestellt
         For iCounter As Short = 1 To 8
-            If Alarm(iCounter - 1) Then
+            If Alarm(iCounter) Then
                 pnlGesamt.Controls("pnlKanal" & iCounter).Controls("lblAlarm" & iCounter).Text =
                     CStr(IIf(pnlGesamt.Controls("pnlKanal" & iCounter).Controls(
                         "lblAlarm" & iCounter).Text = "!", "", "!"))

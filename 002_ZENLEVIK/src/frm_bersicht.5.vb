@@ -17,7 +17,9 @@ Partial Public Class frmÜbersicht
 
         KanalZeiger = ID
         pnlGesamt.Controls("pnlKanal" & CStr(ID)).Controls("lblvorrRG" & CStr(ID)).Text = My.Resources.ÜSichtLBLVorrRG
-        Dim dRes As DialogResult = frmNeu.ShowDialog
+        Dim neu As New frmNeu
+        Dim dRes As DialogResult = neu.ShowDialog
+        neu.Dispose()
         If dRes = Windows.Forms.DialogResult.Cancel Then
             abBruch = True
 
@@ -183,7 +185,7 @@ Partial Public Class frmÜbersicht
                     ' 4.5 s.
                     .Write("(R?)")
                     System.Threading.Thread.Sleep(500)
-                    Dim srl As String = (.ReadExisting)
+                    Dim srl As String = If(.BytesToRead > 0, .ReadExisting, "")
                     If srl <> "" Then
                         nochKanal = True
                         ' Only the first reply ever received is stored as the serial number.

@@ -97,6 +97,8 @@ Friend Module Oberfläche
     End Function
 
     Private Sub Beantworten(ByVal sender As Object, ByVal e As EventArgs)
+        ' a dialog shown again (a default instance) is a new dialog
+        beantwortet.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Modal OrElse Not f.Visible OrElse beantwortet.Contains(f) Then Continue For
             beantwortet.Add(f)
