@@ -67,7 +67,7 @@ Public Class frmHintergrund
 
         'Noch laufende Updates (Programm/ HyperTerminal schließen.)
         Dim ÜP As Process
-        For Each ÜP In Process.GetProcesses()
+        For Each ÜP In Process.GetProcessesByName("ZENLEVIK_Update")
             If ÜP.ProcessName = "ZENLEVIK_Update" Then
                 ÜP.Kill()
             End If

@@ -24,6 +24,7 @@ Friend Module Oberfläche
                                     bereit.Set()
                                     Application.Run()
                                 End Sub)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Ausführen(AddressOf Aufräumen)
         faden.SetApartmentState(ApartmentState.STA)
         faden.IsBackground = True
         faden.Start()
@@ -95,6 +96,21 @@ Friend Module Oberfläche
         Next
         Return alle
     End Function
+
+    ''' <summary>
+    ''' Disposes the program's forms, the open ones and the default instances never shown, so that no
+    ''' form is left to a finalizer when the test domain unloads (Mono's tool strip fails there).
+    ''' </summary>
+    Public Sub Aufräumen()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        Dim formulare As Object = Global.ZENLEVIK.My.MyProject.Forms
+        For Each feld As Reflection.FieldInfo In formulare.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            Dim f As Form = TryCast(feld.GetValue(formulare), Form)
+            If f IsNot Nothing Then f.Dispose()
+        Next
+    End Sub
 
     Private Sub Beantworten(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()

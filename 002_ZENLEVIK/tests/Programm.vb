@@ -9,15 +9,16 @@ Friend Module Programm
     End Property
 
     ''' <summary>
-    ''' Default settings of a program already set up (no first start), single instance off (the test
-    ''' runner is not the program), data under the application title "Tests".
+    ''' Closes the program's forms and gives default settings of a program already set up (no first
+    ''' start), single instance off (the test runner is not the program), data under the application
+    ''' title "Tests"; or, not reset, the settings as saved, as a new start reads them.
     ''' </summary>
-    Public Sub Grundeinstellungen()
-        Ausführen(Sub()
-                      For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                          f.Dispose()
-                      Next
-                  End Sub)
+    Public Sub Grundeinstellungen(Optional ByVal zurücksetzen As Boolean = True)
+        Ausführen(AddressOf Aufräumen)
+        If Not zurücksetzen Then
+            Einstellungen.Reload()
+            Exit Sub
+        End If
         With Einstellungen
             .Reset()
             .NeuStart = False

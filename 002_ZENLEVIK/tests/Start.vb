@@ -49,4 +49,25 @@ Public Class Start
             File.Delete(manifest)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub SpätererStart_ZeigtDieLaufendeMessreihe()
+        Grundeinstellungen()
+        Grundeinstellungen(zurücksetzen:=False)
+        Hauptfenster()
+        Einstellungen.ProbenName(3) = "Neustartprobe"
+        Einstellungen.ProbenEnde(3) = CStr(Now.AddDays(9))
+        Einstellungen.Save()
+        Dim gespeichert As String = Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", SearchOption.AllDirectories).
+            Where(Function(d) d.Contains("ZENLEVIK.Tests")).OrderBy(Function(d) File.GetLastWriteTime(d)).Last()
+        Assert.Contains("Neustartprobe", File.ReadAllText(gespeichert))
+        Grundeinstellungen(zurücksetzen:=False)
+        Assert.Equal("Neustartprobe", Einstellungen.ProbenName(3))
+        Hauptfenster()
+        Ausführen(Sub()
+                      Assert.Equal(1, Einstellungen.AktiveKanäle)
+                      Assert.Equal("Neustartprobe", Formulare.frmÜbersicht.txtBezeichnung3.Text)
+                      Assert.Equal(Global.ZENLEVIK.My.Resources.ZENLEVIK.ÜSichtBTNStop, Formulare.frmÜbersicht.btnStart3.Text)
+                  End Sub)
+    End Sub
 End Class
