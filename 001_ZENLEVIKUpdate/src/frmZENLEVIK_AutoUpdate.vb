@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Diagnostics
 
 Public Class frmZENLEVIK_AutoUpdate
-    Dim pfad As String = My.Application.Info.DirectoryPath.ToString & "\"
+    Dim pfad As String = My.Application.Info.DirectoryPath.ToString & Path.DirectorySeparatorChar
     Dim geStartet As Boolean = False
 
     Private Sub frmZENLEVIK_AutoUpdate_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -64,6 +64,7 @@ Public Class frmHintergrund
         Dim hilfe As Form = New Form
 
         Pfade()
+        AddHandler tsmUpdateVerfügbar.TextBox.DoubleClick, AddressOf tsmUpdateVerfügbar_DoubleClick
 
         'Noch laufende Updates (Programm/ HyperTerminal schließen.)
         Dim ÜP As Process
@@ -518,7 +519,7 @@ Public Class frmHintergrund
         LadeUpdate()
     End Sub
 
-    Private Sub tsmUpdateVerfügbar_DoubleClick(sender As System.Object, e As System.EventArgs) Handles tsmUpdateVerfügbar.DoubleClick
+    Private Sub tsmUpdateVerfügbar_DoubleClick(sender As System.Object, e As System.EventArgs)
 
         tsmUpdateVerfügbar.Visible = False
         tsmSepUpdateVerfügbar.Visible = False
@@ -529,7 +530,7 @@ Public Class frmHintergrund
 
         Dim neuerProc As New Process
 
-        neuerProc.StartInfo.FileName = pfad & "\ZENLEVIK_Update.exe"
+        neuerProc.StartInfo.FileName = Path.Combine(pfad, "ZENLEVIK_Update.exe")
         neuerProc.Start()
 
         My.Settings.letzterUpdateVersuch = Now
