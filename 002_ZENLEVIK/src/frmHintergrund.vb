@@ -67,7 +67,7 @@ Public Class frmHintergrund
 
         'Noch laufende Updates (Programm/ HyperTerminal schließen.)
         Dim ÜP As Process
-        For Each ÜP In Process.GetProcesses()
+        For Each ÜP In Process.GetProcessesByName("ZENLEVIK_Update")
             If ÜP.ProcessName = "ZENLEVIK_Update" Then
                 ÜP.Kill()
             End If
@@ -222,6 +222,9 @@ Public Class frmHintergrund
                 My.Settings.AuftragsNummer.Add("")
             Next
         End If
+
+        'Mono speichert Einstellungen, die nie gesetzt wurden, leer: alle einmal setzen
+        For Each eigenschaft As SettingsProperty In My.Settings.Properties : My.Settings(eigenschaft.Name) = My.Settings(eigenschaft.Name) : Next
 
         My.Settings.Save()
 

@@ -342,7 +342,7 @@ Public Class frmSetup
     Public Sub LoadOnStartup(ByVal DoOrNot As Boolean)
         Dim RegKey As String = "HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run"
         If DoOrNot = True Then
-            My.Computer.Registry.SetValue(RegKey, "ZENLEVIK", My.Application.Info.DirectoryPath & "\" & My.Application.Info.AssemblyName & ".exe")
+            My.Computer.Registry.SetValue(RegKey, "ZENLEVIK", My.Application.Info.DirectoryPath & IO.Path.DirectorySeparatorChar & My.Application.Info.AssemblyName & ".exe")
         Else
             My.Computer.Registry.SetValue(RegKey, "ZENLEVIK", "")
         End If
@@ -378,6 +378,10 @@ Public Class frmSetup
     Private Sub cboDrucker_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboDrucker.SelectedIndexChanged
         If geLaden = False Then Exit Sub
         If sender.SelectedIndex > -1 Then geändert = True
+    End Sub
+
+    Private Sub frmSetup_DoubleClick(sender As Object, e As EventArgs) Handles Me.DoubleClick
+        If Control.ModifierKeys = Keys.Control Then frmSpezial.Show()
     End Sub
 
     Private Sub chkEinzelInstanz_CheckedChanged(sender As Object, e As EventArgs) Handles chkEinzelInstanz.CheckedChanged
