@@ -224,9 +224,6 @@ Public Class frmHintergrund
             Next
         End If
 
-        'Mono speichert Einstellungen, die nie gesetzt wurden, leer: alle einmal setzen
-        For Each eigenschaft As SettingsProperty In My.Settings.Properties : My.Settings(eigenschaft.Name) = My.Settings(eigenschaft.Name) : Next
-
         My.Settings.Save()
 
     End Sub
