@@ -64,6 +64,7 @@ Public Class frmHintergrund
         Dim hilfe As Form = New Form
 
         Pfade()
+        AddHandler tsmUpdateVerfügbar.TextBox.DoubleClick, AddressOf tsmUpdateVerfügbar_DoubleClick
 
         'Noch laufende Updates (Programm/ HyperTerminal schließen.)
         Dim ÜP As Process
@@ -520,7 +521,7 @@ Public Class frmHintergrund
         LadeUpdate()
     End Sub
 
-    Private Sub tsmUpdateVerfügbar_DoubleClick(sender As System.Object, e As System.EventArgs) Handles tsmUpdateVerfügbar.DoubleClick
+    Private Sub tsmUpdateVerfügbar_DoubleClick(sender As System.Object, e As System.EventArgs)
 
         tsmUpdateVerfügbar.Visible = False
         tsmSepUpdateVerfügbar.Visible = False
@@ -531,7 +532,7 @@ Public Class frmHintergrund
 
         Dim neuerProc As New Process
 
-        neuerProc.StartInfo.FileName = pfad & "\ZENLEVIK_Update.exe"
+        neuerProc.StartInfo.FileName = Path.Combine(pfad, "ZENLEVIK_Update.exe")
         neuerProc.Start()
 
         My.Settings.letzterUpdateVersuch = Now
