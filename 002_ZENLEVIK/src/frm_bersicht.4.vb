@@ -237,7 +237,7 @@ Partial Public Class frmÜbersicht
 
         For iCounter As Short = 1 To 8
             If Not My.Settings.TestGerät Then
-                If My.Settings.ProbenName(iCounter) <> "" Then
+                If My.Settings.ProbenName(iCounter) <> "" And My.Settings.AbSchluss(iCounter) <> "1" Then
                     If CDate(My.Settings.ProbenEnde(iCounter)) <= Now Then
                         abSchluss(iCounter)     'Kanal ist Inaktiv
                         txtAktuell.Text = ÜSichtTXTAktuellText11 & My.Settings.ProbenName(iCounter) & ÜSichtTXTAktuellText12

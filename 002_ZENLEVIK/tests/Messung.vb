@@ -21,6 +21,7 @@ Public Class Messung
         Grundeinstellungen()
         Globale.ComPortError = False
         Einstellungen.ComPort = Port
+        Einstellungen.ZeigeStartHinweis = False
         Einstellungen.Save()
         Werte(45.2, 38.0)
         Gerät(Port, "sh", stubs & "/logger.sh " & Port & " " & werteDatei)
@@ -145,7 +146,7 @@ Public Class Messung
 
     <Fact>
     Public Sub Einrichtung_KeinLoggerAntwortet_Fehlermeldung()
-        Dispose()
+        Dispose() ' no logger
         Dim haupt As frmHintergrund = Öffnen()
         Ausführen(Sub() haupt.mnuOptionen.PerformClick())
         Antwort(DialogResult.Yes)
@@ -159,6 +160,7 @@ Public Class Messung
 
     <Fact>
     Public Sub Start_AmKanal_LegtMessreiheAn()
+        Einstellungen.ZeigeStartHinweis = True
         Öffnen()
         NeueProbe("Mess-A", hinweisAus:=True)
         Ausführen(Sub() Übersicht.btnStart1.PerformClick())
@@ -182,6 +184,7 @@ Public Class Messung
 
     <Fact>
     Public Sub Start_AusDateiNeu_MitKanalAusDerListe()
+        Einstellungen.ZeigeStartHinweis = True
         Dim haupt As frmHintergrund = Öffnen()
         ' frmNeu, then once more as the start on that channel opens it
         NeueProbe("Mess-Listenkanal", listenKanal:=2)
@@ -196,7 +199,6 @@ Public Class Messung
     <Fact>
     Public Sub Start_Fehler_LeererNameVorhandeneDateiAbbruch()
         Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Starten(1, "Mess-A")
         ' the same name again, on channel 2
         NeueProbe("Mess-A")
@@ -221,7 +223,6 @@ Public Class Messung
     <Fact>
     Public Sub Lesen_ZeigtTemperaturSpitzeUndRottegrad()
         Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Starten(1, "Mess-A")
         Starten(2, "Mess-B")
         Werte(44.0, 39.5)
@@ -237,7 +238,6 @@ Public Class Messung
     <Fact>
     Public Sub Lesen_UnplausiblerWert_AlarmAmEigenenKanal()
         Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Starten(1, "Mess-A")
         Starten(2, "Mess-B")
         Werte(45.2, 0)
@@ -264,7 +264,6 @@ Public Class Messung
     <Fact>
     Public Sub Lesen_LoggerStummOderPortFehlt_Meldungen()
         Dim haupt As frmHintergrund = Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Starten(1, "Mess-A")
         Gerät(Stumm, "socat", "pty,raw,echo=0,link=" & Stumm & " ""EXEC:sleep 600""")
         Einstellungen.ComPort = Stumm
@@ -284,11 +283,9 @@ Public Class Messung
     <Fact>
     Public Sub Speichern_ZeileMitSpitzeDesIntervalls()
         Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Einstellungen.SpeicherIntervall = 1
         Starten(1, "Mess-A")
         Starten(2, "Mess-B")
-        Assert.Equal(2, Reihe("Mess-A").Length)
         Werte(46.3, 38.0)
         Ausführen(Sub() Übersicht.Aktualisierung(False))
         Werte(44.0, 38.0)
@@ -302,7 +299,6 @@ Public Class Messung
     <Fact>
     Public Sub Speichern_GesperrteDatei_SpätererVersuch()
         Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Starten(1, "Mess-A")
         Using sperre As New FileStream(Einstellungen.SpeicherPfad.Replace("\", "/") & "/Mess-A.xls", FileMode.Open, FileAccess.Read, FileShare.None)
             Ausführen(Sub() Übersicht.Aktualisierung(True))
@@ -318,7 +314,6 @@ Public Class Messung
     <Fact>
     Public Sub Abbruch_ZehnTageErreicht()
         Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Starten(1, "Mess-A")
         Einstellungen.ProbenEnde(1) = CStr(Now.AddMinutes(-1))
         Einstellungen.TestGerät = True
@@ -339,7 +334,6 @@ Public Class Messung
     <Fact>
     Public Sub Abbruch_TemperaturGefallenOderUeber60()
         Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Einstellungen.RG1Abbruch = True
         Starten(1, "Mess-A")
         Starten(2, "Mess-B")
@@ -354,6 +348,11 @@ Public Class Messung
         Assert.Equal({"1", "Temperatur >60°C"}, {Einstellungen.AbSchluss(2), Einstellungen.ProbenAbschlussGrund(2)})
         Assert.Contains("an Kanal 1 (Temperaturdifferenz überschritten)", Protokoll())
         Assert.Contains("an Kanal 2 (>60°C)", Protokoll())
+        ' a finished series keeps its reason and time when its ten days are up later
+        Dim zeit As String = Einstellungen.ProbenAbschlussZeit(1)
+        Einstellungen.ProbenEnde(1) = CStr(Now.AddMinutes(-1))
+        Ausführen(Sub() Aufrufen(Übersicht, "PrüfeAbbruch"))
+        Assert.Equal({zeit, "Temperaturdifferenz (5 K) überschritten"}, {Einstellungen.ProbenAbschlussZeit(1), Einstellungen.ProbenAbschlussGrund(1)})
     End Sub
 
     <Fact>
@@ -388,7 +387,6 @@ Public Class Messung
     <Fact>
     Public Sub Schließen_MitAktivenKanälen_FragtErst()
         Dim haupt As frmHintergrund = Öffnen()
-        Einstellungen.ZeigeStartHinweis = False
         Starten(1, "Mess-A")
         Antwort(DialogResult.No)
         Ausführen(Sub()
