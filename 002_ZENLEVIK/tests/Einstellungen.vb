@@ -9,25 +9,6 @@ Imports ZENLEVIK
 ''' </summary>
 Public Class Optionen
 
-    Private Shared ReadOnly Wurzel As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Optionen).Assembly.Location), "../../../../.."))
-
-    ''' <summary>Runs xdotool on the tests' display and returns what it prints; it may take 20 s at most.</summary>
-    Private Shared Function Xdotool(ByVal argumente As String, Optional ByVal prüfen As Boolean = True) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        If Not p.WaitForExit(20000) Then p.Kill()
-        Assert.True(Not prüfen OrElse p.HasExited AndAlso p.ExitCode = 0, "xdotool " & argumente)
-        Return p.StandardOutput.ReadToEnd().Trim()
-    End Function
-
-    ''' <summary>Waits until a message box (a window without a title) is the active window, and answers it with Enter.</summary>
-    Private Shared Sub MeldungBestätigen()
-        Dim ende As Date = Now.AddSeconds(20)
-        While Xdotool("getactivewindow getwindowname", False) <> "" AndAlso Now < ende
-            Threading.Thread.Sleep(500)
-        End While
-        Xdotool("key Return")
-    End Sub
-
     ''' <summary>Waits for the stand-in's window on the folder and closes it.</summary>
     Private Shared Sub OrdnerFenster(ByVal ordner As String)
         Xdotool("search --sync --onlyvisible --name ""^" & ordner.Replace("\", "/") & "$"" windowkill")

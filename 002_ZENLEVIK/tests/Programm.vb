@@ -1,3 +1,4 @@
+Imports System.IO
 Imports ZENLEVIK
 
 ''' <summary>Fresh settings for a test, and the main window opened as the program opens it.</summary>
@@ -41,4 +42,43 @@ Friend Module Programm
                              Return f
                          End Function)
     End Function
+
+    Public ReadOnly Wurzel As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Programm).Assembly.Location), "../../../../.."))
+
+    ''' <summary>Runs xdotool on the tests' display and returns what it prints; it may take 20 s at most.</summary>
+    Public Function Xdotool(ByVal argumente As String, Optional ByVal prüfen As Boolean = True) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", argumente) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        If Not p.WaitForExit(20000) Then p.Kill()
+        Assert.True(Not prüfen OrElse p.HasExited AndAlso p.ExitCode = 0, "xdotool " & argumente)
+        Return p.StandardOutput.ReadToEnd().Trim()
+    End Function
+
+    ''' <summary>Waits until a message box (a window without a title) is the active window, and answers it with Enter.</summary>
+    Public Sub MeldungBestätigen()
+        Dim ende As Date = Now.AddSeconds(20)
+        While Xdotool("getactivewindow getwindowname", False) <> "" AndAlso Now < ende
+            Threading.Thread.Sleep(500)
+        End While
+        Xdotool("key Return")
+    End Sub
+
+    ''' <summary>
+    ''' Runs the xdotool commands (mouse clicks; %1 is the window) on the visible window of that title, once
+    ''' it has stood for half a second: Mono may replace a window just after showing it. xdotool's pattern
+    ''' matches no letter beyond ASCII with ".", so such letters are matched by "[^ ]*".
+    ''' </summary>
+    Public Sub Fenster(ByVal titel As String, ByVal befehle As String)
+        Dim ende As Date = Now.AddSeconds(20)
+        Dim muster As String = Text.RegularExpressions.Regex.Replace(titel, "[^\x00-\x7F]+", "[^ ]*")
+        Dim suche As Func(Of String) = Function() Xdotool("search --onlyvisible --name """ & muster & """", False).Split(CChar(vbLf)).First()
+        Do
+            Dim fenster As String = suche()
+            Threading.Thread.Sleep(500)
+            If fenster <> "" AndAlso fenster = suche() Then
+                If befehle <> "" Then Xdotool(befehle.Replace("%1", fenster), False)
+                Exit Sub
+            End If
+        Loop While Now < ende
+        Assert.Fail("Fenster " & titel)
+    End Sub
 End Module

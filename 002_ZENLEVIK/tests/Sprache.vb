@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Globalization
 Imports ZENLEVIK
 
@@ -83,5 +84,29 @@ Public Class Sprache
                       ZeigtSprache(haupt, "es")
                       Assert.True(haupt.mnuSpanisch.Checked)
                   End Sub)
+    End Sub
+
+    ''' <summary>The setup's cancel ends the program (End), so this start is the program's own process.</summary>
+    <Fact>
+    Public Sub ErsterStart_SetupAbbrechenZeigtHinweisUndEndet()
+        Dim heim As String = Path.Combine(Path.GetTempPath(), "zenlevik-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(heim)
+        Dim info As New ProcessStartInfo(Path.Combine(Wurzel, "zenlevik.sh")) With {.UseShellExecute = False}
+        info.EnvironmentVariables("HOME") = heim
+        Dim programm As Process = Process.Start(info)
+        Try
+            Fenster("^Sprachauswahl$", "mousemove --window %1 44 57 click 1")
+            Fenster("^OK$", "mousemove --window %1 5 5 click 1")
+            Fenster("^" & Text("HintNeuStartCaption", "de") & "$", "")
+            Fenster("^OK$", "mousemove --window %1 5 5 click 1")
+            Fenster("^" & Text("SetupText", "de") & "$", "")
+            Fenster("^" & Text("SetupBTNAbbrechen", "de") & "$", "mousemove --window %1 5 5 click 1")
+            Fenster("^" & Text("HintEinstAbbruchCaption", "de") & "$", "")
+            Fenster("^OK$", "mousemove --window %1 5 5 click 1")
+            Assert.True(programm.WaitForExit(10000))
+        Finally
+            If Not programm.HasExited Then programm.Kill()
+            Directory.Delete(heim, True)
+        End Try
     End Sub
 End Class
