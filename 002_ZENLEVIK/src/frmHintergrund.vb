@@ -366,7 +366,7 @@ Public Class frmHintergrund
     Private Sub mnuEnglisch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEnglisch.Click, tsmEn.Click
 
         'Abbruch, wenn Programm bereits in der entsprechenden Sprache läuft
-        If My.Application.UICulture.Name = "en-EN" Or My.Application.UICulture.Name = "en" Then Exit Sub
+        If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then Exit Sub
 
         SprachUmstellung("en")
 
@@ -402,7 +402,7 @@ Public Class frmHintergrund
     Private Sub mnuChinesisch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChinesisch.Click, tsmCn.Click
 
         'Abbruch, wenn Programm bereits in der entsprechenden Sprache läuft
-        If My.Application.UICulture.Name = "zh-CHS" Or My.Application.UICulture.Name = "zh" Then Exit Sub
+        If My.Application.UICulture.Name = "zh-CN" Or My.Application.UICulture.Name = "zh" Then Exit Sub
 
         SprachUmstellung("zh")
 

@@ -810,7 +810,7 @@ Public Class frmVerlauf
         For i As Int16 = 1 To 9
             ' With an English UI the grid lines stop earlier. This leaves room for the longer
             ' grade labels, which ZeichneRottegradLinien moves left to match.
-            If My.Application.UICulture.Name = "en-GB" Or My.Application.UICulture.Name = "en" Then
+            If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then
                 If screen Then
                     g.DrawLine(mirkoPen, 0, i * dHöhe / -10, dBreite - 200, i * dHöhe / -10)
                 Else
@@ -827,7 +827,7 @@ Public Class frmVerlauf
         ' Lighter half-step lines sit 30 units (5 °C on paper) above each main line.
         mirkoPen = New Pen(Color.FromArgb(CType(230, Byte), CType(230, Byte), CType(230, Byte)), 0.25)
         For i As Int16 = 1 To 10
-            If My.Application.UICulture.Name = "en-GB" Or My.Application.UICulture.Name = "en" Then
+            If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then
                 If screen Then
                     g.DrawLine(mirkoPen, 0, i * dHöhe / -10 + 30, dBreite - 200, i * dHöhe / -10 + 30)
                 Else
@@ -850,7 +850,7 @@ Public Class frmVerlauf
         Dim textPunkt As Int32
         If screen Then
             textPunkt = dBreite - 80
-            If My.Application.UICulture.Name = "en-GB" Or My.Application.UICulture.Name = "en" Then textPunkt = dBreite - 195
+            If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then textPunkt = dBreite - 195
             g.DrawString(My.Resources.VerlDiagRGV, schrift, Brushes.Gray, textPunkt, dHöhe * -160 / 600 - RG_Offset * dHöhe / 100, strPosF)
             g.DrawString(My.Resources.VerlDiagRGIV, schrift, Brushes.Gray, textPunkt, dHöhe * -220 / 600 - RG_Offset * dHöhe / 100, strPosF)
             g.DrawString(My.Resources.VerlDiagRGIII, schrift, Brushes.Gray, textPunkt, dHöhe * -280 / 600 - RG_Offset * dHöhe / 100, strPosF)
@@ -861,7 +861,7 @@ Public Class frmVerlauf
             Next
         Else
             textPunkt = 875
-            If My.Application.UICulture.Name = "en-GB" Or My.Application.UICulture.Name = "en" Then textPunkt = 765
+            If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then textPunkt = 765
             ' Same layout on paper, at 6 units per degree.
             g.DrawString(My.Resources.VerlDiagRGV, schrift, Brushes.Gray, textPunkt, -160 - (RG_Offset * 6), strPosF)
             g.DrawString(My.Resources.VerlDiagRGIV, schrift, Brushes.Gray, textPunkt, -220 - (RG_Offset * 6), strPosF)

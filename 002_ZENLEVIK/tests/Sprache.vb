@@ -68,9 +68,14 @@ Public Class Sprache
                       haupt.tsmFr.PerformClick()
                       Assert.Same(vorher, Formulare.frmÜbersicht)
 
-                      haupt.tsmCn.PerformClick()
-                      ZeigtSprache(haupt, "zh")
-                      Assert.True(haupt.mnuChinesisch.Checked)
+                      For Each sprache In {(haupt.tsmEn, haupt.mnuEnglisch, "en"), (haupt.tsmCn, haupt.mnuChinesisch, "zh")}
+                          sprache.Item1.PerformClick()
+                          ZeigtSprache(haupt, sprache.Item3)
+                          Assert.True(sprache.Item2.Checked)
+                          vorher = Formulare.frmÜbersicht
+                          sprache.Item2.PerformClick()
+                          Assert.Same(vorher, Formulare.frmÜbersicht)
+                      Next
                   End Sub)
     End Sub
 
