@@ -1,6 +1,7 @@
 ' Stand-in for the clipboard members of My.Computer that fail under Mono, where GetImage returns
-' Nothing after SetImage in the same program. SetImage still puts the image on the system clipboard
-' and keeps a copy, which GetImage hands back when the system clipboard gives none.
+' Nothing after SetImage in the same program. SetImage keeps a copy and puts that copy on the system
+' clipboard (the caller disposes its image, and Mono reads it when another program asks); GetImage
+' hands the copy back when the system clipboard gives none.
 Namespace My
 
     Partial Friend Class MyComputer
@@ -12,7 +13,7 @@ Namespace My
 
         Public Sub SetImage(ByVal image As System.Drawing.Image)
             bild = New System.Drawing.Bitmap(image)
-            System.Windows.Forms.Clipboard.SetImage(image)
+            System.Windows.Forms.Clipboard.SetImage(bild)
         End Sub
 
         Public Function GetImage() As System.Drawing.Image

@@ -187,8 +187,8 @@ Public Class frmVerlauf
             'Übernahme externe Datei
             If externeDaten = True Then
                 komplettPfad = ExternDatei
-                ' The display name is the part after the last backslash.
-                dateiName = komplettPfad.Remove(0, (komplettPfad.LastIndexOf("\") + 1))
+                ' The display name is the part after the last backslash or slash.
+                dateiName = komplettPfad.Remove(0, (komplettPfad.LastIndexOfAny("\/") + 1))
             End If
             '2. Initialisierungen
             If File.Exists(komplettPfad) = False Then
@@ -196,7 +196,7 @@ Public Class frmVerlauf
                 If Ergebnis = DialogResult.Yes Then
                     If dlgDateiPfad.ShowDialog = DialogResult.Cancel Then Exit Sub
                     komplettPfad = dlgDateiPfad.FileName
-                    dateiName = komplettPfad.Remove(0, (komplettPfad.LastIndexOf("\") + 1))
+                    dateiName = komplettPfad.Remove(0, (komplettPfad.LastIndexOfAny("\/") + 1))
                 Else
                     dateiGeladen = False
                     Exit Sub
@@ -433,7 +433,7 @@ Public Class frmVerlauf
                 End If
             End If
             Try
-                DiagrammBild.Save(imgDateiname, speicherFormat)
+                DiagrammBild.Save(imgDateiname.Replace("\", Path.DirectorySeparatorChar), speicherFormat)
                 ' After a failed scale calculation the image is still saved, but the message is
                 ' skipped once and the flag is cleared.
                 If SpeicherProblem = False Then
@@ -472,7 +472,7 @@ Public Class frmVerlauf
         Try
             ' The PDF is saved next to the data file and named after the part of the file name
             ' before the first dot.
-            Dim Dateiname As String = DateiVorhanden(System.IO.Path.Combine(komplettPfad.Remove(komplettPfad.LastIndexOf("\")), dateiName.Split(".")(0) & ".pdf"))
+            Dim Dateiname As String = DateiVorhanden(System.IO.Path.Combine(komplettPfad.Remove(komplettPfad.LastIndexOfAny("\/")), Me.dateiName.Split(".")(0) & ".pdf"))
             If Dateiname <> "" Then pdfDoc.Save(Dateiname)
             If Dateiname <> "" Then System.Windows.Forms.MessageBox.Show("PDF_Dokument erfolgreich erstellt", Dateiname.Substring(Dateiname.LastIndexOf("\") + 1), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
         Catch ex As Exception
@@ -495,7 +495,7 @@ Public Class frmVerlauf
             ElseIf Entscheidung = vbNo Then
                 Dim neuName As String = dateiName.Split(".")(0)
                 Dim eingabeName As String = InputBox("Geben Sie hier einen neuen Dateinamen ein." & vbCrLf & "Die Endung "".pdf"" wird automatisch angefügt.", "Neuer Dateiname", neuName)
-                fileName = komplettPfad.Substring(0, komplettPfad.LastIndexOf("\") + 1) & eingabeName & ".pdf"
+                fileName = komplettPfad.Substring(0, komplettPfad.LastIndexOfAny("\/") + 1) & eingabeName & ".pdf"
                 fileName = DateiVorhanden(fileName)
             End If
             If Globale.globFileInUse(fileName) Then
@@ -689,7 +689,7 @@ Public Class frmVerlauf
             End If
             sString = CStr(i * 10)
             strPosF.Alignment = StringAlignment.Far
-            g.DrawString(sString, schriftArtF, Brushes.Black, -15, i * dHöhe / -10 - g.MeasureString(sString, schriftArtF).Height / 2, strPosF)
+            g.DrawString(sString, schriftArtF, Brushes.Black, -15, i * IIf(screen, dHöhe, 600) / -10 - g.MeasureString(sString, schriftArtF).Height / 2, strPosF)
         Next
         strPosF.Alignment = StringAlignment.Center
         ' TagesAnzahl is the number of minutes from the first reading to midnight of the date at

@@ -75,7 +75,7 @@ Partial Public Class frmÜbersicht
 
         ' 3. das Bild speichern
         Try
-            dfButton.Save(sPfad, ImgFormat)
+            dfButton.Save(sPfad.Replace("\", Path.DirectorySeparatorChar), ImgFormat)
 
         Catch ex As Exception
             MessageBox.Show(My.Resources.VerlImgSaveErrorText, My.Resources.VerlImgSaveErrorCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -517,7 +517,7 @@ Partial Public Class frmÜbersicht
         Dim sPfad As String = My.Settings.SpeicherPfad & "\" & sProbeName & sNameEnde
 
         Try
-            Button.Save(sPfad, ImgFormat)
+            Button.Save(sPfad.Replace("\", Path.DirectorySeparatorChar), ImgFormat)
             MessageBox.Show("""" _
                             & sProbeName & sNameEnde _
                             & My.Resources.VerlImgSavedText1 _

@@ -100,6 +100,8 @@ Friend Module Oberfläche
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Modal OrElse Not f.Visible OrElse beantwortet.Contains(f) Then Continue For
             beantwortet.Add(f)
+            ' A common dialog (file, print) shows the same form again on its next ShowDialog.
+            AddHandler f.VisibleChanged, Sub() If Not f.Visible Then beantwortet.Remove(f)
             Dim feld = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Dim text As String = If(feld IsNot Nothing, CStr(feld.GetValue(f)), String.Join(" ", Steuerelemente(f).OfType(Of Label)().Select(Function(l) l.Text)))
             Dialoge.Add(f.Text & " | " & text)
