@@ -1,7 +1,7 @@
-' Stand-in for the clipboard members of My.Computer that fail under Mono, where GetImage returns
-' Nothing after SetImage in the same program. SetImage keeps a copy and puts that copy on the system
-' clipboard (the caller disposes its image, and Mono reads it when another program asks); GetImage
-' hands the copy back when the system clipboard gives none.
+' Stand-in for the clipboard members of My.Computer that fail under Mono: there GetImage returns
+' Nothing after SetImage in the same program, and other programs can't paste an image that Mono put
+' on the system clipboard. SetImage keeps a copy, which GetImage hands back, and puts the copy on the
+' system clipboard as a PNG through xclip (Debian's package), which serves it to other programs.
 Namespace My
 
     Partial Friend Class MyComputer
@@ -13,12 +13,17 @@ Namespace My
 
         Public Sub SetImage(ByVal image As System.Drawing.Image)
             bild = New System.Drawing.Bitmap(image)
-            System.Windows.Forms.Clipboard.SetImage(bild)
+            Dim datei As String = System.IO.Path.GetTempFileName()
+            bild.Save(datei, System.Drawing.Imaging.ImageFormat.Png)
+            Dim xclip As New Process
+            xclip.StartInfo = New ProcessStartInfo("xclip", "-selection clipboard -t image/png -i " & datei) With {.UseShellExecute = False}
+            xclip.Start()
+            xclip.WaitForExit()
+            System.IO.File.Delete(datei)
         End Sub
 
         Public Function GetImage() As System.Drawing.Image
-            Dim systemBild As System.Drawing.Image = System.Windows.Forms.Clipboard.GetImage()
-            Return If(systemBild, bild)
+            Return bild
         End Function
 
         Public Sub Clear()

@@ -182,11 +182,16 @@ Public Class Verlauf
         Grundeinstellungen()
         Hauptfenster()
         ÖffneDatei(Datei("VerlaufKopie", Now.AddDays(-1)))
-        Ausführen(Sub()
-                      Global.ZENLEVIK.My.Computer.Clipboard.Clear()
-                      Formulare.frmHintergrund.mnuKopieren.PerformClick()
-                      Assert.Equal(New Size(1120, 760), Global.ZENLEVIK.My.Computer.Clipboard.GetImage().Size)
-                  End Sub)
+        Process.Start(New ProcessStartInfo("xclip", "-selection clipboard -i /dev/null") With {.UseShellExecute = False}).WaitForExit()
+        Ausführen(Sub() Formulare.frmHintergrund.mnuKopieren.PerformClick())
+        ' Pasted by another program, as a user would paste it.
+        Dim einfügen As Process = Process.Start(New ProcessStartInfo("xclip", "-selection clipboard -t image/png -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim png As New MemoryStream
+        einfügen.StandardOutput.BaseStream.CopyTo(png)
+        png.Position = 0
+        Using bild As Image = Image.FromStream(png)
+            Assert.Equal(New Size(1120, 760), bild.Size)
+        End Using
     End Sub
 
     <Fact>
