@@ -187,8 +187,8 @@ Public Class frmVerlauf
             'Übernahme externe Datei
             If externeDaten = True Then
                 komplettPfad = ExternDatei
-                ' The display name is the part after the last backslash.
-                dateiName = komplettPfad.Remove(0, (komplettPfad.LastIndexOf("\") + 1))
+                ' The display name is the part after the last backslash or slash.
+                dateiName = komplettPfad.Remove(0, (komplettPfad.LastIndexOfAny("\/") + 1))
             End If
             '2. Initialisierungen
             If File.Exists(komplettPfad) = False Then
@@ -196,7 +196,7 @@ Public Class frmVerlauf
                 If Ergebnis = DialogResult.Yes Then
                     If dlgDateiPfad.ShowDialog = DialogResult.Cancel Then Exit Sub
                     komplettPfad = dlgDateiPfad.FileName
-                    dateiName = komplettPfad.Remove(0, (komplettPfad.LastIndexOf("\") + 1))
+                    dateiName = komplettPfad.Remove(0, (komplettPfad.LastIndexOfAny("\/") + 1))
                 Else
                     dateiGeladen = False
                     Exit Sub
@@ -433,7 +433,7 @@ Public Class frmVerlauf
                 End If
             End If
             Try
-                DiagrammBild.Save(imgDateiname, speicherFormat)
+                DiagrammBild.Save(imgDateiname.Replace("\", Path.DirectorySeparatorChar), speicherFormat)
                 ' After a failed scale calculation the image is still saved, but the message is
                 ' skipped once and the flag is cleared.
                 If SpeicherProblem = False Then
@@ -472,7 +472,7 @@ Public Class frmVerlauf
         Try
             ' The PDF is saved next to the data file and named after the part of the file name
             ' before the first dot.
-            Dim Dateiname As String = DateiVorhanden(System.IO.Path.Combine(komplettPfad.Remove(komplettPfad.LastIndexOf("\")), dateiName.Split(".")(0) & ".pdf"))
+            Dim Dateiname As String = DateiVorhanden(System.IO.Path.Combine(komplettPfad.Remove(komplettPfad.LastIndexOfAny("\/")), Me.dateiName.Split(".")(0) & ".pdf"))
             If Dateiname <> "" Then pdfDoc.Save(Dateiname)
             If Dateiname <> "" Then System.Windows.Forms.MessageBox.Show("PDF_Dokument erfolgreich erstellt", Dateiname.Substring(Dateiname.LastIndexOf("\") + 1), System.Windows.Forms.MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Information)
         Catch ex As Exception
@@ -495,7 +495,7 @@ Public Class frmVerlauf
             ElseIf Entscheidung = vbNo Then
                 Dim neuName As String = dateiName.Split(".")(0)
                 Dim eingabeName As String = InputBox("Geben Sie hier einen neuen Dateinamen ein." & vbCrLf & "Die Endung "".pdf"" wird automatisch angefügt.", "Neuer Dateiname", neuName)
-                fileName = komplettPfad.Substring(0, komplettPfad.LastIndexOf("\") + 1) & eingabeName & ".pdf"
+                fileName = komplettPfad.Substring(0, komplettPfad.LastIndexOfAny("\/") + 1) & eingabeName & ".pdf"
                 fileName = DateiVorhanden(fileName)
             End If
             If Globale.globFileInUse(fileName) Then
@@ -689,7 +689,7 @@ Public Class frmVerlauf
             End If
             sString = CStr(i * 10)
             strPosF.Alignment = StringAlignment.Far
-            g.DrawString(sString, schriftArtF, Brushes.Black, -15, i * dHöhe / -10 - g.MeasureString(sString, schriftArtF).Height / 2, strPosF)
+            g.DrawString(sString, schriftArtF, Brushes.Black, -15, i * IIf(screen, dHöhe, 600) / -10 - g.MeasureString(sString, schriftArtF).Height / 2, strPosF)
         Next
         strPosF.Alignment = StringAlignment.Center
         ' TagesAnzahl is the number of minutes from the first reading to midnight of the date at
@@ -810,7 +810,7 @@ Public Class frmVerlauf
         For i As Int16 = 1 To 9
             ' With an English UI the grid lines stop earlier. This leaves room for the longer
             ' grade labels, which ZeichneRottegradLinien moves left to match.
-            If My.Application.UICulture.Name = "en-GB" Or My.Application.UICulture.Name = "en" Then
+            If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then
                 If screen Then
                     g.DrawLine(mirkoPen, 0, i * dHöhe / -10, dBreite - 200, i * dHöhe / -10)
                 Else
@@ -827,7 +827,7 @@ Public Class frmVerlauf
         ' Lighter half-step lines sit 30 units (5 °C on paper) above each main line.
         mirkoPen = New Pen(Color.FromArgb(CType(230, Byte), CType(230, Byte), CType(230, Byte)), 0.25)
         For i As Int16 = 1 To 10
-            If My.Application.UICulture.Name = "en-GB" Or My.Application.UICulture.Name = "en" Then
+            If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then
                 If screen Then
                     g.DrawLine(mirkoPen, 0, i * dHöhe / -10 + 30, dBreite - 200, i * dHöhe / -10 + 30)
                 Else
@@ -850,7 +850,7 @@ Public Class frmVerlauf
         Dim textPunkt As Int32
         If screen Then
             textPunkt = dBreite - 80
-            If My.Application.UICulture.Name = "en-GB" Or My.Application.UICulture.Name = "en" Then textPunkt = dBreite - 195
+            If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then textPunkt = dBreite - 195
             g.DrawString(My.Resources.VerlDiagRGV, schrift, Brushes.Gray, textPunkt, dHöhe * -160 / 600 - RG_Offset * dHöhe / 100, strPosF)
             g.DrawString(My.Resources.VerlDiagRGIV, schrift, Brushes.Gray, textPunkt, dHöhe * -220 / 600 - RG_Offset * dHöhe / 100, strPosF)
             g.DrawString(My.Resources.VerlDiagRGIII, schrift, Brushes.Gray, textPunkt, dHöhe * -280 / 600 - RG_Offset * dHöhe / 100, strPosF)
@@ -861,7 +861,7 @@ Public Class frmVerlauf
             Next
         Else
             textPunkt = 875
-            If My.Application.UICulture.Name = "en-GB" Or My.Application.UICulture.Name = "en" Then textPunkt = 765
+            If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then textPunkt = 765
             ' Same layout on paper, at 6 units per degree.
             g.DrawString(My.Resources.VerlDiagRGV, schrift, Brushes.Gray, textPunkt, -160 - (RG_Offset * 6), strPosF)
             g.DrawString(My.Resources.VerlDiagRGIV, schrift, Brushes.Gray, textPunkt, -220 - (RG_Offset * 6), strPosF)
