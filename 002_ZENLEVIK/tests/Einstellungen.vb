@@ -85,6 +85,8 @@ Public Class Optionen
             End With
         Finally
             logger.Kill()
+            logger.WaitForExit()
+            File.Delete("/dev/ttyUSB6")     ' killed, socat leaves its link, which another pseudo-terminal may take
         End Try
     End Sub
 

@@ -205,8 +205,13 @@ Public Class Messung
         Antwort(DialogResult.OK)
         Ausführen(Sub() Übersicht.btnStart2.PerformClick())
         Assert.Equal(Texte.ÜSichtStartDateiExistCaption & " | " & Texte.ÜSichtStartDateiExistText, Dialoge.Last())
-        ' an empty name: frmNeu says so, then the start
-        NeueProbe("")
+        ' an empty name (typed and deleted, as Start waits for a name): frmNeu says so, then the start
+        Antwort(Sub(f)
+                    Dim neu As frmNeu = CType(f, frmNeu)
+                    neu.txtProbenBezeichnung.Text = "x"
+                    neu.txtProbenBezeichnung.Text = ""
+                    neu.BeginInvoke(New Action(AddressOf neu.btnStart.PerformClick))
+                End Sub)
         Antwort(DialogResult.OK)
         Antwort(DialogResult.OK)
         Ausführen(Sub() Übersicht.btnStart2.PerformClick())
