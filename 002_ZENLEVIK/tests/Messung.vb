@@ -36,6 +36,11 @@ Public Class Messung
         Next
         geräte.Clear()
         File.Delete(werteDatei)
+        Aufräumen()
+    End Sub
+
+    ''' <summary>Deletes these tests' series files in the data folder.</summary>
+    Private Sub Aufräumen()
         Dim ordner As String = Einstellungen.SpeicherPfad.Replace("\", "/")
         If Not Directory.Exists(ordner) Then Exit Sub
         For Each datei As String In Directory.GetFiles(ordner, "Mess-*.xls")
@@ -86,10 +91,11 @@ Public Class Messung
         Next
     End Sub
 
-    ''' <summary>The main window with the overview, its clock stopped.</summary>
+    ''' <summary>The main window with the overview, its clock stopped, and no series files of earlier tests.</summary>
     Private Function Öffnen() As frmHintergrund
         Dim haupt As frmHintergrund = Hauptfenster()
         Ausführen(Sub() Übersicht.tmrZeit.Stop())
+        Aufräumen()
         Return haupt
     End Function
 
