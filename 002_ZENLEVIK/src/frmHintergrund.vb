@@ -273,7 +273,9 @@ Public Class frmHintergrund
         KanalZeiger = 0
 
         'Neue Datei erstellen:
-        frmNeu.ShowDialog()
+        Dim neu As New frmNeu
+        neu.ShowDialog()
+        neu.Dispose()
 
     End Sub
 
