@@ -238,18 +238,15 @@ Partial Public Class frmÜbersicht
         For iCounter As Short = 1 To 8
             If Not My.Settings.TestGerät Then
                 If My.Settings.ProbenName(iCounter) <> "" And My.Settings.AbSchluss(iCounter) <> "1" Then
+                    ' A finished series (AbSchluss "1") is not checked again, so its reason, time and log line are written once.
                     If CDate(My.Settings.ProbenEnde(iCounter)) <= Now Then
                         abSchluss(iCounter)     'Kanal ist Inaktiv
                         txtAktuell.Text = ÜSichtTXTAktuellText11 & My.Settings.ProbenName(iCounter) & ÜSichtTXTAktuellText12
                         ToolTip1.SetToolTip(pnlGesamt.Controls("pnlKanal" & iCounter).Controls("lblAlarm" & iCounter), ÜSichtPNLKanalTTip1)
-                        ' The log is written only on the first pass, because AbSchluss is set to
-                        ' "1" right after this check.
-                        If My.Settings.AbSchluss(iCounter) <> "1" Then
-                            Dim tmp As String = Now.ToString
-                            tmp = tmp & " - Abschluss Messreihe " & My.Settings.ProbenName(iCounter)
-                            tmp = tmp & " an Kanal " & iCounter & " (10 Tage erreicht)"
-                            logData(tmp)
-                        End If
+                        Dim tmp As String = Now.ToString
+                        tmp = tmp & " - Abschluss Messreihe " & My.Settings.ProbenName(iCounter)
+                        tmp = tmp & " an Kanal " & iCounter & " (10 Tage erreicht)"
+                        logData(tmp)
                         My.Settings.AbSchluss(iCounter) = "1"
                         My.Settings.ProbenAbschlussZeit(iCounter) = Now
                         My.Settings.ProbenAbschlussGrund(iCounter) = "10 Tage erreicht"
@@ -275,12 +272,10 @@ Partial Public Class frmÜbersicht
                                         ÜSichtTXTAktuellText12
                                     ToolTip1.SetToolTip(pnlGesamt.Controls("pnlKanal" & iCounter).Controls("lblAlarm" & iCounter),
                                         ÜSichtPNLKanalTTip2 & My.Settings.TempDifferenz & " k")
-                                    If My.Settings.AbSchluss(iCounter) <> "1" Then
-                                        Dim tmp As String = Now.ToString
-                                        tmp = tmp & " - Abschluss Messreihe " & My.Settings.ProbenName(iCounter)
-                                        tmp = tmp & " an Kanal " & iCounter & " (Temperaturdifferenz überschritten)"
-                                        logData(tmp)
-                                    End If
+                                    Dim tmp As String = Now.ToString
+                                    tmp = tmp & " - Abschluss Messreihe " & My.Settings.ProbenName(iCounter)
+                                    tmp = tmp & " an Kanal " & iCounter & " (Temperaturdifferenz überschritten)"
+                                    logData(tmp)
                                     My.Settings.AbSchluss(iCounter) = "1"
                                     My.Settings.ProbenAbschlussZeit(iCounter) = Now
                                     My.Settings.ProbenAbschlussGrund(iCounter) = "Temperaturdifferenz (" &
