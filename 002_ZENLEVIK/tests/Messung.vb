@@ -13,7 +13,6 @@ Public Class Messung
     Private Const Port As String = "/dev/ttyUSB3"
     Private Const Stumm As String = "/dev/ttyUSB4"
     Private ReadOnly werteDatei As String = Path.GetTempFileName()
-    Private ReadOnly stubs As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Messung).Assembly.Location), "../../../../../stubs"))
     Private ReadOnly geräte As New Dictionary(Of String, Process)
     Private ReadOnly protokollVorher As Integer
 
@@ -24,7 +23,7 @@ Public Class Messung
         Einstellungen.ZeigeStartHinweis = False
         Einstellungen.Save()
         Werte(45.2, 38.0)
-        Gerät(Port, "sh", stubs & "/logger.sh " & Port & " " & werteDatei)
+        Gerät(Port, "sh", Wurzel & "/stubs/logger.sh " & Port & " " & werteDatei)
         protokollVorher = Protokoll().Length
     End Sub
 
@@ -79,11 +78,6 @@ Public Class Messung
     Private Shared Function Kanal(ByVal nummer As Integer, ByVal name As String) As Control
         Return Übersicht.pnlGesamt.Controls("pnlKanal" & nummer).Controls(name & nummer)
     End Function
-
-    ''' <summary>Runs a routine that is not public (a timer's or a control's On… method, or the form's own).</summary>
-    Private Shared Sub Aufrufen(ByVal ziel As Object, ByVal methode As String, ParamArray argumente() As Object)
-        ziel.GetType().GetMethod(methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ziel, argumente)
-    End Sub
 
     Private Shared Sub Ticken(ByVal uhr As Timer, Optional ByVal mal As Integer = 1)
         For i As Integer = 1 To mal

@@ -43,6 +43,11 @@ Friend Module Programm
                          End Function)
     End Function
 
+    ''' <summary>Runs a routine that is not public (a timer's or a control's On… method, or the form's own).</summary>
+    Public Sub Aufrufen(ByVal ziel As Object, ByVal methode As String, ParamArray argumente() As Object)
+        ziel.GetType().GetMethod(methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ziel, argumente)
+    End Sub
+
     Public ReadOnly Wurzel As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Programm).Assembly.Location), "../../../../.."))
 
     ''' <summary>Runs xdotool on the tests' display and returns what it prints; it may take 20 s at most.</summary>

@@ -24,7 +24,7 @@ Public Class Update
         frei.Start()
         Dim port As Integer = CType(frei.LocalEndpoint, IPEndPoint).Port
         frei.Stop()
-        server = Process.Start(Path.GetFullPath(Path.Combine(exeOrdner, "../../../../../stubs/updateserver.sh")), port & " " & serverOrdner)
+        server = Process.Start(Wurzel & "/stubs/updateserver.sh", port & " " & serverOrdner)
         For i As Integer = 1 To 50
             Try
                 Using verbindung As New TcpClient("127.0.0.1", port)
@@ -186,7 +186,7 @@ Public Class Update
         Try
             Ausführen(Sub()
                           haupt.tsmUpdateVerfügbar.Visible = True
-                          GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(haupt.tsmUpdateVerfügbar.TextBox, {EventArgs.Empty})
+                          Aufrufen(haupt.tsmUpdateVerfügbar.TextBox, "OnDoubleClick", EventArgs.Empty)
                           Assert.False(haupt.tsmUpdateVerfügbar.Visible)
                       End Sub)
         Finally

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports ZENLEVIK
 Imports Texte = ZENLEVIK.My.Resources.ZENLEVIK
 
@@ -46,10 +45,6 @@ Public Class Verlauf
         Return Datei(name, Now.AddMinutes(-vorMinuten))
     End Function
 
-    Private Sub Doppelklick(ByVal c As Control)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>
     ''' Answers Mono's file or print dialog as a user does, a moment after it opened (a click while Mono's
     ''' file view still makes its thumbnails deadlocks): the path into the name box, then the button.
@@ -88,12 +83,12 @@ Public Class Verlauf
         Kanalreihe("VerlaufKanal", 5)
         Dialoge.Clear()
         Antwort(DialogResult.OK)
-        Ausführen(Sub() Doppelklick(Formulare.frmÜbersicht.pnlKanal1))
+        Ausführen(Sub() Aufrufen(Formulare.frmÜbersicht.pnlKanal1, "OnDoubleClick", EventArgs.Empty))
         Assert.Equal(Texte.ÜSichtKanalDpplKlickFehlerCaption & " | " & Texte.ÜSichtKanalDpplKlickFehlerText, Dialoge.Single())
         Assert.False(Ausführen(Function() Formulare.frmVerlauf.Visible))
 
         Kanalreihe("VerlaufKanal")
-        Ausführen(Sub() Doppelklick(Formulare.frmÜbersicht.pnlKanal1.Controls("lblKanal1")))
+        Ausführen(Sub() Aufrufen(Formulare.frmÜbersicht.pnlKanal1.Controls("lblKanal1"), "OnDoubleClick", EventArgs.Empty))
         Ausführen(Sub()
                       Dim haupt As frmHintergrund = Formulare.frmHintergrund
                       With Formulare.frmVerlauf
@@ -139,7 +134,7 @@ Public Class Verlauf
         Dialoge.Clear()
         Antwort(DialogResult.Yes)
         Dialogknopf("Open", pfad)
-        Ausführen(Sub() Doppelklick(Formulare.frmÜbersicht.pnlKanal1))
+        Ausführen(Sub() Aufrufen(Formulare.frmÜbersicht.pnlKanal1, "OnDoubleClick", EventArgs.Empty))
         Assert.StartsWith(Texte.VerlFileNotExistCaption & " | " & Texte.VerlFileNotExistText1 & "VerlaufWeg.xls", Dialoge(0))
         Assert.Equal(Texte.VerlLBLDiagrammNameText & "VerlaufDatei""", Ausführen(Function() Formulare.frmVerlauf.lblDiagrammName.Text))
     End Sub
