@@ -31,10 +31,9 @@ Module CustomFont
             Runtime.InteropServices.Marshal.Copy(My.Resources.PRESDNTN, 0, fontMemPointer, My.Resources.PRESDNTN.Length)
 
             'pass font to the font collection
+            ' The collection reads the font from this memory for as long as it lives, which is the
+            ' program's lifetime, so the memory is not freed.
             _pfc.AddMemoryFont(fontMemPointer, My.Resources.PRESDNTN.Length)
-
-            'don't need this memory anymore if a copy is loaded in the private font collection
-            Runtime.InteropServices.Marshal.FreeCoTaskMem(fontMemPointer)
         Catch ex As Exception
         End Try
 

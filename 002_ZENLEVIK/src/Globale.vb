@@ -105,7 +105,8 @@ Module Globale
     End Function
 
     ''' <summary>
-    ''' Any exception from Send, such as an unresolvable name or no network, gives False.
+    ''' Any exception from Send, such as an unresolvable name or no network, gives False, and so
+    ''' does a reply without success, such as a timeout.
     ''' </summary>
     Function glob_TestInternetVerbindung()
 
@@ -116,10 +117,11 @@ Module Globale
         Dim InternetPing As New Ping
 
         Try                                             ' zur Anmeldung vom Debugger "zulassen" lassen
-            InternetPing.Send("musterfirma.example")
-            Return True                                 ' falls Verbindung geklappt hat
+            Return InternetPing.Send("musterfirma.example").Status = IPStatus.Success   ' falls Verbindung geklappt hat
         Catch Fehler As Exception
             Return False
+        Finally
+            InternetPing.Dispose()
         End Try
 
     End Function

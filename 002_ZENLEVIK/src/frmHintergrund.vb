@@ -35,6 +35,7 @@ Public Class frmHintergrund
                                                         MessageBoxIcon.Error) = DialogResult.No) Then
 
                 e.Cancel = True
+                Exit Sub
 
             End If
 

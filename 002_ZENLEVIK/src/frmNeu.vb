@@ -17,22 +17,22 @@ Public Class frmNeu
         Next
         If My.Settings.ProbeNahme.Count < 8 Then
             For a As Byte = My.Settings.ProbeNahme.Count To 8
-                My.Settings.ProbeNahme(a) = ""
+                My.Settings.ProbeNahme.Add("")
             Next
         End If
         If My.Settings.ProbenEingang.Count < 8 Then
             For a As Byte = My.Settings.ProbenEingang.Count To 8
-                My.Settings.ProbenEingang(a) = ""
+                My.Settings.ProbenEingang.Add("")
             Next
         End If
         If My.Settings.MessFühlerNr.Count < 8 Then
             For a As Byte = My.Settings.MessFühlerNr.Count To 8
-                My.Settings.MessFühlerNr(a) = ""
+                My.Settings.MessFühlerNr.Add("")
             Next
         End If
         If My.Settings.AuftragsNummer.Count < 8 Then
             For a As Byte = My.Settings.AuftragsNummer.Count To 8
-                My.Settings.AuftragsNummer(a) = ""
+                My.Settings.AuftragsNummer.Add("")
             Next
         End If
 

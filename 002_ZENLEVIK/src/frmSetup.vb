@@ -89,11 +89,11 @@ Public Class frmSetup
         chkAutoUpdate.Enabled = My.Settings.UpdateIntervall > 0
         btnInternetTest.Enabled = My.Settings.UpdateIntervall > 0
         chkAutoUpdate.Checked = My.Settings.AutoUpdate
-        ' These three lines run after the UpdateIntervall checks, so an interval of 0 always
-        ' disables auto update and the internet test.
-        If My.Settings.SpeicherIntervall = 0 Then chkAutoUpdate.Checked = False
-        If My.Settings.SpeicherIntervall = 0 Then chkAutoUpdate.Enabled = False
-        If My.Settings.SpeicherIntervall = 0 Then btnInternetTest.Enabled = False
+        ' These three lines run after the UpdateIntervall checks, so an update interval of 0 always
+        ' unticks and disables auto update and disables the internet test.
+        If My.Settings.UpdateIntervall = 0 Then chkAutoUpdate.Checked = False
+        If My.Settings.UpdateIntervall = 0 Then chkAutoUpdate.Enabled = False
+        If My.Settings.UpdateIntervall = 0 Then btnInternetTest.Enabled = False
         'wenn ein Kanal aktiviert ist, kann das Speicherintervall nicht verändert werden 08.01.2019
         If My.Settings.AktiveKanäle > 0 Then cboSpeicherIntervall.Enabled = False
         numLaborTemp.Value = My.Settings.LaborTemp
@@ -177,14 +177,21 @@ Public Class frmSetup
         ' detection applies. Load reverses it at 472.
         My.Settings.AutoComPort = Not cboComPort.Enabled
         My.Settings.SpeicherPfad = txtSpeicherPfad.Text
-        ' If the path is empty or invalid, Create throws before My.Settings.Save, so nothing is
-        ' persisted.
-        If Not IO.Directory.Exists(txtSpeicherPfad.Text) Then
-            Dim DirInfo As DirectoryInfo = New IO.DirectoryInfo(txtSpeicherPfad.Text)
-            DirInfo.Create()
-        End If
-        ' CInt throws on non-numeric text typed into the combo. For example, "60" gives 60.
-        My.Settings.SpeicherIntervall = CInt(cboSpeicherIntervall.Text)
+        ' If the path is empty or invalid, Create throws, and CInt throws on non-numeric text typed
+        ' into the combo (for example, "60" gives 60). The error is shown and the settings are read
+        ' back as saved. The setup stays open, except as the first start's dialog, which Speichern
+        ' closes with OK (its DialogResult), so that start goes on with the saved settings.
+        Try
+            If Not IO.Directory.Exists(txtSpeicherPfad.Text) Then
+                Dim DirInfo As DirectoryInfo = New IO.DirectoryInfo(txtSpeicherPfad.Text)
+                DirInfo.Create()
+            End If
+            My.Settings.SpeicherIntervall = CInt(cboSpeicherIntervall.Text)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Resources.ZENLEVIK.SetupText, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            My.Settings.Reload()
+            Exit Sub
+        End Try
         My.Settings.NeuStart = False
         ' CheckState maps to the Boolean setting as Unchecked 0 -> False and Checked 1 -> True.
         My.Settings.AusdruckAmEnde = chkAusdruckAmEnde.CheckState
@@ -269,22 +276,22 @@ Public Class frmSetup
 
     Private Sub chkAusdruckAmEnde_CheckedChanged(sender As Object, e As EventArgs) Handles chkAusdruckAmEnde.CheckedChanged
         If geLaden = False Then Exit Sub
-        ' The flag is assigned, not just set: returning this box to its loaded state sets geändert
-        ' back to False.
-        geändert = IIf(chkAusdruckAmEnde.Checked = AusDruckCState, False, True)
+        ' The flag is only set, so an earlier change still counts when this box returns to its
+        ' loaded state.
+        If chkAusdruckAmEnde.Checked <> AusDruckCState Then geändert = True
     End Sub
 
     Private Sub chkAbbruchBeiDeltaT_CheckedChanged(sender As Object, e As EventArgs) Handles chkAbbruchBeiDeltaT.CheckedChanged
         If geLaden = False Then Exit Sub
-        geändert = IIf(chkAbbruchBeiDeltaT.Checked = DeltaTAbbruchCState, False, True)
+        If chkAbbruchBeiDeltaT.Checked <> DeltaTAbbruchCState Then geändert = True
     End Sub
 
     ''' <summary>
-    ''' This also fires for chkAutoUpdate, but only chkSystemStart is compared.
+    ''' This also fires for chkAutoUpdate, which is compared with its stored setting.
     ''' </summary>
     Private Sub chkSystemStart_CheckedChanged(sender As Object, e As EventArgs) Handles chkSystemStart.CheckedChanged, chkAutoUpdate.CheckedChanged
         If geLaden = False Then Exit Sub
-        geändert = IIf(chkSystemStart.Checked = SystemStartCState, False, True)
+        If chkSystemStart.Checked <> SystemStartCState Or chkAutoUpdate.Checked <> My.Settings.AutoUpdate Then geändert = True
     End Sub
 
     Private Sub btnInternetTest_Click(sender As Object, e As EventArgs) Handles btnInternetTest.Click

@@ -44,17 +44,25 @@ Public Class frmSpezial
 
     Private Sub btnSpeichern_Click(sender As System.Object, e As System.EventArgs) Handles btnSpeichern.Click
         ' The combo boxes accept typed text, so each value must convert to its setting's type.
-        My.Settings.LeseIntervall = CShort(Me.cboDatenHolen.Text)
-        My.Settings.TempDifferenz = CDec(Me.cboTempDifferenz.Text)
-        My.Settings.RG1Abbruch = Me.chkRG1Abbruch.Checked
-        My.Settings.SpeicherIntervall = CInt(Me.cboDatenSpeichern.Text)
-        ' "nie" is stored as 0; any other text must convert with CInt.
-        If Me.cboAutoUpdate.Text = "nie" Then
-            My.Settings.UpdateIntervall = 0
-        End If
-        If Not Me.cboAutoUpdate.Text = "nie" Then
-            My.Settings.UpdateIntervall = CInt(Me.cboAutoUpdate.Text)
-        End If
+        ' A text that does not convert is reported, the settings are read back as saved and the
+        ' form stays open.
+        Try
+            My.Settings.LeseIntervall = CShort(Me.cboDatenHolen.Text)
+            My.Settings.TempDifferenz = CDec(Me.cboTempDifferenz.Text)
+            My.Settings.RG1Abbruch = Me.chkRG1Abbruch.Checked
+            My.Settings.SpeicherIntervall = CInt(Me.cboDatenSpeichern.Text)
+            ' "nie" is stored as 0; any other text must convert with CInt.
+            If Me.cboAutoUpdate.Text = "nie" Then
+                My.Settings.UpdateIntervall = 0
+            End If
+            If Not Me.cboAutoUpdate.Text = "nie" Then
+                My.Settings.UpdateIntervall = CInt(Me.cboAutoUpdate.Text)
+            End If
+        Catch ex As Exception
+            MessageBox.Show("Falsche Eingabe! Bitte geben Sie nur Zahlen ein.", "Achtung Eingabe!", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            My.Settings.Reload()
+            Exit Sub
+        End Try
 
         My.Settings.Save()
         Me.Close()
@@ -66,7 +74,7 @@ Public Class frmSpezial
     ''' Only a pick from the list, where SelectedIndex is 0 or more, marks the form as changed;
     ''' typed text does not.
     ''' </summary>
-    Private Sub cboTempDifferenz_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboTempDifferenz.SelectedIndexChanged, cboAutoUpdate.SelectedIndexChanged, cboDatenHolen.SelectedIndexChanged
+    Private Sub cboTempDifferenz_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboTempDifferenz.SelectedIndexChanged, cboAutoUpdate.SelectedIndexChanged, cboDatenHolen.SelectedIndexChanged, cboDatenSpeichern.SelectedIndexChanged
         If Not geLaden Then
             Exit Sub
         End If

@@ -151,6 +151,7 @@ Public Class frmVerlauf
         btnSchließen.Text = My.Resources.VerlBtnSchließenText
         Me.Cursor = Cursors.Default
         LadeVorgang = False
+        Me.ResumeLayout(False)
         Me.ResumeLayout(True)
     End Sub
     ''' <summary>
@@ -213,6 +214,7 @@ Public Class frmVerlauf
                 ReDim Preserve DatenZeile(ZeilenZaehler)
                 DatenZeile(ZeilenZaehler) = Gelesen.ReadLine()
             End While
+            Gelesen.Close()
             ReDim MessDatum(ZeilenZaehler)
             ReDim MessZeit(ZeilenZaehler)
             ReDim MessWert(ZeilenZaehler)
@@ -240,11 +242,11 @@ Public Class frmVerlauf
                     Dim hilf As DateTime = CDate(Zeit.Substring(0, Stelle))
                     If Zeit.Count > 8 Then
                         ' Turns a 12-hour reading into 24-hour time using the suffix after the
-                        ' eight-character time. "03:15:00 p.m." becomes 15:15 and "12:40:00 a.m."
+                        ' time and its space. "3:15:00 p.m." becomes 15:15 and "12:40:00 a.m."
                         ' becomes 00:40. Only the time of day is kept later, so the day that
                         ' AddHours rolls over does not matter.
-                        If (Zeit.Substring(9) = "p.m.") And Not (Hour(hilf) = 12) Then hilf = hilf.AddHours(12)
-                        If (Zeit.Substring(9) = "a.m.") And (Hour(hilf) = 12) Then hilf = hilf.AddHours(12)
+                        If (Zeit.Substring(Stelle + 1) = "p.m.") And Not (Hour(hilf) = 12) Then hilf = hilf.AddHours(12)
+                        If (Zeit.Substring(Stelle + 1) = "a.m.") And (Hour(hilf) = 12) Then hilf = hilf.AddHours(12)
                     End If
                     MessDatum(ZeilenZaehler) = CDate(DatenZeile(ZeilenZaehler).Split(vbTab)(0))
                     MessZeit(ZeilenZaehler) = CDate(hilf)
@@ -258,7 +260,6 @@ Public Class frmVerlauf
                 End If
                 ZeilenZaehler += 1
             End While
-            Gelesen.Close()
         End If
         '5. Schlußwert(e) ermitteln
         Dim Zeitpunkt As DateTime
@@ -331,6 +332,7 @@ Public Class frmVerlauf
         ' again on every repaint.
         Dim g As Graphics = pnlGrafik.CreateGraphics()
         ZeichneDiagrammBild(g, False, True)
+        g.Dispose()
     End Sub
     ''' <summary>
     ''' Mit dem Schließen wird auch gleich die Übersicht wieder eingeblendet.
@@ -363,6 +365,7 @@ Public Class frmVerlauf
                 aktDrucker = dlgDrucken.PrinterSettings.PrinterName
             Else
                 MessageBox.Show(My.Resources.VerlDLGDruckenText, My.Resources.VerlDLGDruckenCaption, MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                g.Dispose() : p.Dispose()
                 Exit Sub
             End If
         End If
@@ -375,6 +378,7 @@ Public Class frmVerlauf
         Catch ex As Exception
             MessageBox.Show(My.Resources.VerlDruckErrorText, My.Resources.VerlDruckErrorCaption, MessageBoxButtons.OK, MessageBoxIcon.Hand)
         End Try
+        g.Dispose() : p.Dispose()
     End Sub
     Private Sub DruckDiagramm(ByVal obj As Object, ByVal e As PrintPageEventArgs)
         ZeichneDiagrammBild(e.Graphics, True, False)
@@ -424,7 +428,7 @@ Public Class frmVerlauf
             Dim imgDateiname As String = My.Settings.SpeicherPfad & "\" & beZeichnung & speicherStr
             If File.Exists(imgDateiname) = True Then
                 Dim Entscheidung As DialogResult = MessageBox.Show(My.Resources.VerlImgSaveFileExistText1 & beZeichnung & speicherStr & My.Resources.VerlImgSaveFileExistText2 & vbCrLf & My.Resources.VerlImgSaveFileExistText3 & vbCrLf & vbCrLf & My.Resources.VerlImgSaveFileExistText4, My.Resources.VerlImgSaveFileExistCaption, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Error)
-                If Entscheidung = DialogResult.Cancel Then Exit Sub
+                If Entscheidung = DialogResult.Cancel Then zeichenBlatt.Dispose() : DiagrammBild.Dispose() : Exit Sub
                 ' An empty answer to the name prompt keeps the existing name, so the file is then
                 ' overwritten.
                 If Entscheidung = DialogResult.No Then
@@ -495,6 +499,8 @@ Public Class frmVerlauf
             ElseIf Entscheidung = vbNo Then
                 Dim neuName As String = dateiName.Split(".")(0)
                 Dim eingabeName As String = InputBox("Geben Sie hier einen neuen Dateinamen ein." & vbCrLf & "Die Endung "".pdf"" wird automatisch angefügt.", "Neuer Dateiname", neuName)
+                ' A cancelled prompt returns "", which cancels the export.
+                If eingabeName = "" Then Return ""
                 fileName = komplettPfad.Substring(0, komplettPfad.LastIndexOfAny("\/") + 1) & eingabeName & ".pdf"
                 fileName = DateiVorhanden(fileName)
             End If
@@ -526,6 +532,7 @@ Public Class frmVerlauf
         g.FillRectangle(Brushes.LemonChiffon, 0, 0, dBreite, dHöhe)
         ZeichneKurve(g, screen)
         Zeichenblatt.DrawImage(VerlaufGrafik, 60, 10)
+        g.Dispose()
         VerlaufGrafik.Dispose()
         Zeichenblatt.Dispose()
     End Sub
@@ -621,7 +628,9 @@ Public Class frmVerlauf
         gesZeit = IIf(My.Settings.DiagrammDekade = True, 60 * 24 * 10, (StopZeitPunkt - StartZeitPunkt).TotalMinutes)
         ' If the span is zero, for instance a file with a single reading, the quotient is infinite
         ' and converting it to Decimal throws. The handler then sets SpeicherProblem so that
-        ' abGelegt skips its success message.
+        ' abGelegt skips its success message. On screen the message is shown once (angezeigt is
+        ' counted first), as each repaint, also one while or after the message shows, draws the
+        ' chart again.
         Try
             If screen Then
                 schritt = dBreite / (gesZeit / My.Settings.SpeicherIntervall)
@@ -629,7 +638,8 @@ Public Class frmVerlauf
                 schritt = 960 / (gesZeit / My.Settings.SpeicherIntervall)
             End If
         Catch ex As Exception
-            MessageBox.Show(My.Resources.VerlZeichenProblemText, My.Resources.VerlZeichenProblemCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            If screen Then angezeigt += 1
+            If Not screen Or angezeigt = 1 Then MessageBox.Show(My.Resources.VerlZeichenProblemText, My.Resources.VerlZeichenProblemCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
             SpeicherProblem = True
             Exit Sub
         End Try
@@ -682,7 +692,7 @@ Public Class frmVerlauf
         For i As Integer = 0 To 10
             If screen Then
                 g.DrawLine(pSkala, (-10), i * dHöhe / -10, 0, i * dHöhe / -10)
-                If i < 10 Then g.DrawLine(pSkala, (-5), i * dHöhe / -10 - 30, 0, i * dHöhe / -10 - 30)
+                If i < 10 Then g.DrawLine(pSkala, (-5), i * dHöhe / -10 - dHöhe / 20, 0, i * dHöhe / -10 - dHöhe / 20)
             Else
                 g.DrawLine(pSkala, (-10), i * -60, 0, i * -60)
                 If i < 10 Then g.DrawLine(pSkala, (-5), i * -60 - 30, 0, i * -60 - 30)
@@ -730,7 +740,7 @@ Public Class frmVerlauf
                     End If
                 Next
             Else
-                If anzTage = 1 Then g.DrawString(Format(Now, "d"), schriftArtF, Brushes.Black, 480, 10, strPosF)
+                If anzTage = 1 Then g.DrawString(Format(StartZeitPunkt, "d"), schriftArtF, Brushes.Black, 480, 10, strPosF)
                 Dim Zeitpunkt As Integer = IIf(screen = True, TagesAnzahl * (dBreite / gesZeit), TagesAnzahl * (960 / gesZeit))
                 Dim tempZeit As Integer = 0
                 For i As Integer = 0 To anzTage - 1
@@ -824,18 +834,18 @@ Public Class frmVerlauf
                 End If
             End If
         Next
-        ' Lighter half-step lines sit 30 units (5 °C on paper) above each main line.
+        ' Lighter half-step lines sit half a step (5 °C, 30 units on paper) from each main line.
         mirkoPen = New Pen(Color.FromArgb(CType(230, Byte), CType(230, Byte), CType(230, Byte)), 0.25)
         For i As Int16 = 1 To 10
             If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then
                 If screen Then
-                    g.DrawLine(mirkoPen, 0, i * dHöhe / -10 + 30, dBreite - 200, i * dHöhe / -10 + 30)
+                    g.DrawLine(mirkoPen, 0, i * dHöhe / -10 + dHöhe / 20, dBreite - 200, i * dHöhe / -10 + dHöhe / 20)
                 Else
                     g.DrawLine(mirkoPen, 0, i * (-60) + 30, 760, i * (-60) + 30)
                 End If
             Else
                 If screen Then
-                    g.DrawLine(mirkoPen, 0, i * dHöhe / -10 + 30, dBreite - 90, i * dHöhe / -10 + 30)
+                    g.DrawLine(mirkoPen, 0, i * dHöhe / -10 + dHöhe / 20, dBreite - 90, i * dHöhe / -10 + dHöhe / 20)
                 Else
                     g.DrawLine(mirkoPen, 0, i * (-60) + 30, 870, i * (-60) + 30)
                 End If

@@ -156,6 +156,8 @@ Partial Public Class frmÜbersicht
         Dim UEString As String = "Musterfirma Messtechnik AG"
         ' The text's bottom edge is placed 35 px above the form height.
         e.Graphics.DrawString(UEString, UEFont, Brushes.White, 20, Me.Height - e.Graphics.MeasureString(UEString, UEFont).Height - 35, UEFormat)
+        UEFormat.Dispose()
+        UEFont.Dispose()
 
 
     End Sub

@@ -123,7 +123,10 @@ Partial Public Class frmÜbersicht
         ' Takes only the last character of the name, which works because channels are numbered 1
         ' to 8.
         Dim ID As Short = CShort(Mid(sender.name, sender.name.length))
-        If pnlGesamt.Controls("pnlKanal" & ID).Controls("btnStart" & ID).Text = "Start" Then Exit Sub
+        If pnlGesamt.Controls("pnlKanal" & ID).Controls("btnStart" & ID).Text = "Start" Then
+            Me.ResumeLayout()
+            Exit Sub
+        End If
         Dim Vergleich As Date = CDate(My.Settings.ProbenEnde(ID)).AddDays(-10)
         ' Refuses to open the history until three storage intervals have passed since the start,
         ' which is ProbenEnde minus 10 days. With SpeicherIntervall 5, the history is blocked for
@@ -131,6 +134,7 @@ Partial Public Class frmÜbersicht
         If Vergleich.AddMinutes(CDbl(My.Settings.SpeicherIntervall * 3)) > Now Then
             MessageBox.Show(ÜSichtKanalDpplKlickFehlerText, ÜSichtKanalDpplKlickFehlerCaption, _
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.ResumeLayout()
             Exit Sub
         End If
         ' KanalZeiger tells the history form which channel to show, so it must be set before Show.

@@ -237,7 +237,9 @@ Partial Public Class frmÜbersicht
             If My.Settings.ProbenName(n) <> "" Then
                 If My.Settings.AbSchluss(n) = "0" Or My.Settings.AbSchluss(n) = "" Then
                     'diese wird noch verwende!
-                    If IsNumeric(RückGabe(n - 1)) Then AbleseWert(n) = CInt(RückGabe(n - 1)) / 10
+                    ' An empty or non-numeric reply counts as 0, so it raises the alarm below
+                    ' instead of leaving the previous reading in place.
+                    If IsNumeric(RückGabe(n - 1)) Then AbleseWert(n) = CInt(RückGabe(n - 1)) / 10 Else AbleseWert(n) = 0
                     ' Only readings from 1 to 105 inclusive count as plausible. Anything else
                     ' marks the channel as in alarm and leaves both stored peaks unchanged.
                     If AbleseWert(n) < 1 Or AbleseWert(n) > 105 Then
@@ -266,12 +268,12 @@ Partial Public Class frmÜbersicht
                         pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtvorrRG" & CStr(n)).Text = RotteGrad(My.Settings.MaxTemp(n))
                     End If
                     Alarm(n) = Alarme
-                    AlarmGesamt = Alarme
+                    If Alarme Then AlarmGesamt = True
                     pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("lblKanal" & CStr(n)).ForeColor = IIf(Alarme, Color.Red, Color.Black)
                     pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtAktTemp" & CStr(n)).ForeColor = IIf(Alarme, Color.Red, Color.Black)
                     pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtMaxTemp" & CStr(n)).ForeColor = IIf(Alarme, Color.Red, Color.Black)
                     ToolTip1.SetToolTip(pnlGesamt.Controls("pnlKanal" & CStr(n)), IIf(Alarme, My.Resources.ÜSichtPNLKanalTTipError, My.Resources.ÜSichtLBLKanal & " " & CStr(n) & My.Resources.ÜSichtPNLKanalTTip))
-                    txtAktuell.ForeColor = IIf(Alarme, Color.Red, Color.Black)
+                    txtAktuell.ForeColor = IIf(AlarmGesamt, Color.Red, Color.Black)
                 End If
             End If
         Next n

@@ -61,16 +61,19 @@ Partial Public Class frmÜbersicht
 
         ' 1b. frisch zeichnen (jeweils neu machen müssen!)
         starteProtokollDruck()
+        ZeichneProtokoll(dfG)
 
         ' 2. zu druckendes File (Bild) definieren: irgendwelche Infos noch nötig? = NEIN!
         Dim sPfad As String = My.Settings.SpeicherPfad & "\" & sProbeName & "_P" & sNameEnde
 
         ' <<<Bildname ist vielleicht pro Kanal nur 1 x pro Tag möglich!>>>
-        If File.Exists(sPfad) Then      ' neue Datei mit "_1" am Ende => wenn Datei bereits vorhanden?!
-            ' If "<name>_P" already exists, "<name>_1" is used, dropping the "_P". An existing
-            ' "<name>_1" file is then replaced by the save.
-            sPfad = My.Settings.SpeicherPfad & "\" & sProbeName & "_1" & sNameEnde
-        End If
+        Dim Nummer As Integer = 0
+        While File.Exists(sPfad)      ' neue Datei mit "_1" am Ende => wenn Datei bereits vorhanden?!
+            ' If "<name>_P" already exists, "<name>_1" is used, dropping the "_P", then "<name>_2"
+            ' and so on, so no earlier image is replaced.
+            Nummer += 1
+            sPfad = My.Settings.SpeicherPfad & "\" & sProbeName & "_" & Nummer & sNameEnde
+        End While
 
 
         ' 3. das Bild speichern
@@ -109,6 +112,7 @@ Partial Public Class frmÜbersicht
                 dfDrucker = dlgDrucken.PrinterSettings.PrinterName
             Else
                 MessageBox.Show(My.Resources.VerlDLGDruckenText, My.Resources.VerlDLGDruckenCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                okG.Dispose()
                 Exit Sub
             End If
         End If
@@ -116,9 +120,8 @@ Partial Public Class frmÜbersicht
 
         With mPrint
             .PrinterSettings.PrinterName = dfDrucker          ' 1. Druckernamen einsetzen
-            ' The document name takes the sample name from KanalZeiger, while the page body uses
-            ' DruckID.
-            .DocumentName = My.Resources.ÜSichtProtPrüfprotokoll & " - " & My.Settings.ProbenName(KanalZeiger)                ' Kanal mit Probenname!: Document-Name!
+            ' The document name takes the sample name of DruckID, the channel the page body prints.
+            .DocumentName = My.Resources.ÜSichtProtPrüfprotokoll & " - " & My.Settings.ProbenName(DruckID)                ' Kanal mit Probenname!: Document-Name!
             .DefaultPageSettings.Landscape = False              ' LandscapeModus ist immer False
             ' A new PrintDocument is created on every call, so the handler is never attached
             ' twice.
@@ -126,6 +129,7 @@ Partial Public Class frmÜbersicht
         End With
 
         mPrint.Print()                                      ' 4. Druck losschicken!
+        okG.Dispose()
 
     End Sub
 
@@ -376,15 +380,18 @@ Partial Public Class frmÜbersicht
         g.DrawString(Prefix, ft2, wbrSchwarz, Left, 159, sf)
 
         ' Time from the derived start to the peak, e.g. start day 10 14:00 and peak day 13 20:30
-        ' give 3 d, 6 h + 30 min. There is no empty check here, so an empty or unparsable
-        ' MaxZeitPunkt or ProbenEnde makes CDate throw and the page is not finished.
-        Dim MaxZeit As TimeSpan = CDate(My.Settings.MaxZeitPunkt(DruckID)) - CDate(My.Settings.ProbenEnde(DruckID)).AddDays(-10)
+        ' give 3 d, 6 h + 30 min. An empty MaxZeitPunkt or ProbenEnde keeps "./.", as the start
+        ' above does.
+        Prefix = "./."
+        If My.Settings.MaxZeitPunkt(DruckID) <> "" And My.Settings.ProbenEnde(DruckID) <> "" Then
+            Dim MaxZeit As TimeSpan = CDate(My.Settings.MaxZeitPunkt(DruckID)) - CDate(My.Settings.ProbenEnde(DruckID)).AddDays(-10)
 
-        ' Only the days, hours and minutes components are shown, and seconds are dropped. A peak
-        ' before the start gives negative parts.
-        Prefix = MaxZeit.Days & " d, "
-        Prefix = Prefix & MaxZeit.Hours & " h + "
-        Prefix = Prefix & MaxZeit.Minutes & " min."
+            ' Only the days, hours and minutes components are shown, and seconds are dropped. A peak
+            ' before the start gives negative parts.
+            Prefix = MaxZeit.Days & " d, "
+            Prefix = Prefix & MaxZeit.Hours & " h + "
+            Prefix = Prefix & MaxZeit.Minutes & " min."
+        End If
         g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 158, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
@@ -396,9 +403,10 @@ Partial Public Class frmÜbersicht
         g.DrawString(Prefix, ft2, wbrSchwarz, Left, 173, sf)
 
         ft = New Font("Arial", 16, FontStyle.Bold)
-        ' CDec parses MaxTemp with the current culture's decimal separator and throws on an empty
-        ' entry.
-        Prefix = My.Resources.ÜSichtProtRottegrad & " " & RotteGrad(CDec(My.Settings.MaxTemp(DruckID)))
+        ' CDec parses MaxTemp with the current culture's decimal separator; an empty entry gives
+        ' "./." as grade.
+        Prefix = My.Resources.ÜSichtProtRottegrad & " ./."
+        If My.Settings.MaxTemp(DruckID) <> "" Then Prefix = My.Resources.ÜSichtProtRottegrad & " " & RotteGrad(CDec(My.Settings.MaxTemp(DruckID)))
 
         g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 170, sf)
 
@@ -572,16 +580,24 @@ Partial Public Class frmÜbersicht
             End If
 
             ' CInt rounds halves to even, so "2.5" selects channel 2. The number is not
-            ' range-checked against the settings collections, and an out-of-range index throws.
+            ' range-checked against the settings collections; an out-of-range index throws and
+            ' cancels the edit below.
             DatenZeile = CInt(DatenZeile)
 
-            ' Cancelling an InputBox returns "", which is stored as given.
-            My.Settings.ProbenName(CInt(DatenZeile)) = InputBox("Geben Sie bitte die Bezeichnung für die Probe an Kanal " & DatenZeile & " ein.")
-            My.Settings.ProbenEnde(CInt(DatenZeile)) = InputBox("Geben Sie bitte den Startzeitpunkt für die Messwertaufnahme an Kanal " & DatenZeile & " im Format ""TT.MM.JJJJ hh:mm"" ein.")
-            ' An empty or non-numeric answer makes CInt throw, so Save below is not reached.
-            My.Settings.AktiveKanäle = CInt(InputBox("Wieviele Kanäle sind aktuell aktiv? Bitte geben Sie nur die entsprechende Ziffer ein."))
+            ' Cancelling an InputBox returns "", which is stored as given for the name. A start that
+            ' is no date or a number of channels that is no number cancels the whole edit: the
+            ' settings are read back as saved.
+            Try
+                My.Settings.ProbenName(CInt(DatenZeile)) = InputBox("Geben Sie bitte die Bezeichnung für die Probe an Kanal " & DatenZeile & " ein.")
+                ' ProbenEnde holds the start plus ten days, as starteMessreihe stores it.
+                My.Settings.ProbenEnde(CInt(DatenZeile)) = CDate(InputBox("Geben Sie bitte den Startzeitpunkt für die Messwertaufnahme an Kanal " & DatenZeile & " im Format ""TT.MM.JJJJ hh:mm"" ein.")).AddDays(10)
+                My.Settings.AktiveKanäle = CInt(InputBox("Wieviele Kanäle sind aktuell aktiv? Bitte geben Sie nur die entsprechende Ziffer ein."))
 
-            My.Settings.Save()
+                My.Settings.Save()
+            Catch ex As Exception
+                MessageBox.Show("Falsche Eingabe! Die manuelle Anpassung wird abgebrochen.")
+                My.Settings.Reload()
+            End Try
             ändereSettings = False
             lblÜberschrift.ForeColor = Color.FromKnownColor(KnownColor.ControlText)
 

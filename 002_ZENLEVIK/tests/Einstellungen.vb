@@ -62,6 +62,13 @@ Public Class Optionen
                           f.cboGrafikFormat.Text = "Bitmap (*.bmp)"
                           f.cboSpeicherIntervall.Text = "120"
                           f.numLaborTemp.Value = 25
+                          ' an empty path: the error is shown, nothing is kept, the setup stays open
+                          Dim pfad As String = Einstellungen.SpeicherPfad
+                          f.txtSpeicherPfad.Text = ""
+                          Antwort(DialogResult.OK)
+                          f.btnSpeichern.PerformClick()
+                          Assert.True(f.Visible)
+                          Assert.Equal({pfad, "/dev/ttyUSB6"}, {Einstellungen.SpeicherPfad, Einstellungen.ComPort})
                           f.txtSpeicherPfad.Text = ordner & "/neu"
                           Antwort(DialogResult.No)
                           f.btnAbbrechen.PerformClick()
@@ -182,11 +189,22 @@ Public Class Optionen
                                             Formulare.frmSpezial.Show()
                                             Return Formulare.frmSpezial
                                         End Function)
+        ' a text that is no number: said so, nothing kept, the form stays open
+        Antwort(DialogResult.OK)
+        Ausführen(Sub()
+                      f.cboDatenHolen.SelectedItem = "2"
+                      f.cboAutoUpdate.Text = "x"
+                      f.btnSpeichern.PerformClick()
+                      Assert.True(f.Visible)
+                  End Sub)
+        Assert.Equal("Achtung Eingabe! | Falsche Eingabe! Bitte geben Sie nur Zahlen ein.", Dialoge.Last())
+        Assert.Equal(5S, Einstellungen.LeseIntervall)
         Ausführen(Sub()
                       f.cboAutoUpdate.SelectedItem = "14"
                       f.btnSpeichern.PerformClick()
                   End Sub)
         Assert.Equal(14, Einstellungen.UpdateIntervall)
+        Assert.Equal(2S, Einstellungen.LeseIntervall)
     End Sub
 
     <Fact>

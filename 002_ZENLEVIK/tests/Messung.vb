@@ -189,9 +189,12 @@ Public Class Messung
         ' frmNeu, then once more as the start on that channel opens it
         NeueProbe("Mess-Listenkanal", listenKanal:=2)
         NeueProbe("Mess-Listenkanal")
+        ' a stored list shorter than the eight channels is filled up
+        Einstellungen.ProbenEingang = New Specialized.StringCollection()
         Ausführen(Sub() haupt.mnuNeu.PerformClick())
         Assert.Equal(0, OffeneAntworten())
         Assert.Equal("Mess-Listenkan", Einstellungen.ProbenName(2))
+        Assert.Equal(CStr(Today), Einstellungen.ProbenEingang(2))
         Assert.Empty(Reihe("Mess-Listenkan"))
         Assert.Equal(1, Einstellungen.AktiveKanäle)
     End Sub
@@ -263,6 +266,21 @@ Public Class Messung
                       Assert.Equal("!", alarm.Text)
                       Aufrufen(alarm, "OnDoubleClick", EventArgs.Empty)
                       Assert.Equal(Color.Black, Kanal(2, "txtAktTemp").ForeColor)
+                  End Sub)
+        ' channel 1 in alarm, channel 2 reading after it: the notice keeps the alarm
+        Werte(0, 39.5)
+        Ausführen(Sub()
+                      Übersicht.Aktualisierung(False)
+                      Assert.Equal("39.5", Kanal(2, "txtAktTemp").Text)
+                      Assert.Equal(Texte.ÜSichtTXTAktuellError1 & 1 & Texte.ÜSichtTXTAktuellError2, Übersicht.txtAktuell.Text)
+                      Assert.Equal(Color.Red, Übersicht.txtAktuell.ForeColor)
+                  End Sub)
+        ' no reading for channel 2 (the logger answers ERROR): an alarm, not the last reading
+        Werte(45.2)
+        Ausführen(Sub()
+                      Übersicht.Aktualisierung(False)
+                      Assert.Equal("???", Kanal(2, "txtAktTemp").Text)
+                      Assert.True(Übersicht.lblAlarm2.Visible)
                   End Sub)
     End Sub
 
@@ -374,11 +392,24 @@ Public Class Messung
         Ausführen(Sub() Assert.Equal(Color.Red, Übersicht.lblÜberschrift.ForeColor))
         Antwort(DialogResult.OK, "3")
         Antwort(DialogResult.OK, "Mess-C")
-        Antwort(DialogResult.OK, "15.12.2026 10:00")
+        Antwort(DialogResult.OK, Format(New Date(2026, 12, 15, 10, 0, 0), "g"))
         Antwort(DialogResult.OK, "1")
         doppelklick("ctrl")
-        Assert.Equal({"Mess-C", "15.12.2026 10:00"}, {Einstellungen.ProbenName(3), Einstellungen.ProbenEnde(3)})
+        ' the start entered, stored as its end ten days later
+        Assert.Equal({"Mess-C", CStr(New Date(2026, 12, 25, 10, 0, 0))}, {Einstellungen.ProbenName(3), Einstellungen.ProbenEnde(3)})
         Assert.Equal(1, Einstellungen.AktiveKanäle)
+        ' the number of channels cancelled: the edit is cancelled and disarmed
+        doppelklick("shift")
+        Antwort(DialogResult.OK, "3")
+        Antwort(DialogResult.OK, "Mess-D")
+        Antwort(DialogResult.OK, Format(New Date(2026, 12, 16, 9, 0, 0), "g"))
+        Antwort(DialogResult.Cancel)
+        Antwort(DialogResult.OK)
+        doppelklick("ctrl")
+        Assert.Equal(" | Falsche Eingabe! Die manuelle Anpassung wird abgebrochen.", Dialoge.Last())
+        Assert.Equal({"Mess-C", CStr(New Date(2026, 12, 25, 10, 0, 0))}, {Einstellungen.ProbenName(3), Einstellungen.ProbenEnde(3)})
+        Ausführen(Sub() Assert.Equal(Color.FromKnownColor(KnownColor.ControlText), Übersicht.lblÜberschrift.ForeColor))
+        doppelklick("ctrl")
         ' a channel that is no number, twice: cancelled
         doppelklick("shift")
         Antwort(DialogResult.OK, "x")
@@ -399,6 +430,12 @@ Public Class Messung
                       Assert.True(haupt.Visible)
                   End Sub)
         Assert.Equal(Texte.HintClosingCaption & " | " & Texte.HintClosingText1 & vbCrLf & vbCrLf & Texte.HintClosingText2, Dialoge.Last())
+        Assert.DoesNotContain(" - Programmende", Protokoll())
+        Antwort(DialogResult.Yes)
+        Ausführen(Sub()
+                      haupt.Close()
+                      Assert.False(haupt.Visible)
+                  End Sub)
         Assert.Contains(" - Programmende", Protokoll())
     End Sub
 End Class

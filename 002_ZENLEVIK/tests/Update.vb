@@ -72,11 +72,14 @@ Public Class Update
         Return Directory.GetFiles(Path.Combine(exeOrdner, "upd")).Select(Function(d) Path.GetFileName(d)).OrderBy(Function(d) d).ToArray()
     End Function
 
-    ''' <summary>Runs the action while musterfirma.example does not resolve, so the program's ping fails.</summary>
-    Private Shared Sub OhnePing(ByVal aktion As Action)
+    ''' <summary>
+    ''' Runs the action while musterfirma.example does not resolve, or resolves to the given address, so
+    ''' the program's ping fails.
+    ''' </summary>
+    Private Shared Sub OhnePing(ByVal aktion As Action, Optional ByVal adresse As String = Nothing)
         Dim hosts As String = File.ReadAllText("/etc/hosts")
         Try
-            File.WriteAllText("/etc/hosts", String.Join(vbLf, hosts.Split(CChar(vbLf)).Where(Function(z) Not z.Contains("musterfirma.example"))))
+            File.WriteAllText("/etc/hosts", String.Join(vbLf, hosts.Split(CChar(vbLf)).Where(Function(z) Not z.Contains("musterfirma.example"))) & If(adresse Is Nothing, "", vbLf & adresse & " musterfirma.example" & vbLf))
             aktion()
         Finally
             File.WriteAllText("/etc/hosts", hosts)
@@ -275,6 +278,11 @@ Public Class Update
         Ausführen(Sub()
                       Assert.Equal("Error!", Formulare.frmSetup.btnInternetTest.Text)
                       Assert.Equal(Color.Red, Formulare.frmSetup.btnInternetTest.ForeColor)
+                      Formulare.frmSetup.btnInternetTest.PerformClick()
+                      Assert.Equal("OK!", Formulare.frmSetup.btnInternetTest.Text)
                   End Sub)
+        ' the name resolves, but no answer comes (an address that is never routed)
+        OhnePing(Sub() Ausführen(Sub() Formulare.frmSetup.btnInternetTest.PerformClick()), "240.0.0.1")
+        Ausführen(Sub() Assert.Equal("Error!", Formulare.frmSetup.btnInternetTest.Text))
     End Sub
 End Class

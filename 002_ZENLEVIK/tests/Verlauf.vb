@@ -128,6 +128,26 @@ Public Class Verlauf
                       Assert.Equal("1:30", verlauf.txtZeit.Text)
                       verlauf.Close()
                   End Sub)
+        ' a file with 12-hour times: the peak at 1 p.m., 1:30 after the first reading
+        File.WriteAllLines(pfad, {"11:30:00 a.m.", "12:00:00 p.m.", "1:00:00 p.m.", "1:30:00 p.m."}.Select(Function(zeit, i) Format(Today, "d") & vbTab & zeit & vbTab & {25, 40, 48.5, 47}(i) & vbTab & "30"))
+        verlauf = ÖffneDatei(pfad)
+        Ausführen(Sub()
+                      Assert.Equal("1:30", verlauf.txtZeit.Text)
+                      verlauf.Close()
+                  End Sub)
+        ' a single reading: the chart says once that there are too few readings, however often it is drawn
+        Einstellungen.DiagrammDekade = False
+        File.WriteAllLines(pfad, {Format(Today, "d") & vbTab & "10:00:00" & vbTab & "25" & vbTab & "30"})
+        Dialoge.Clear()
+        Dialogknopf("Open", pfad)
+        Antwort(DialogResult.OK)
+        Ausführen(Sub() Formulare.frmHintergrund.mnuÖffnen.PerformClick())
+        Ausführen(Sub() Formulare.frmVerlauf.Refresh())
+        Ausführen(Sub()
+                      Formulare.frmVerlauf.Refresh()
+                      Formulare.frmVerlauf.Close()
+                  End Sub)
+        Assert.Single(Dialoge, Function(d) d.StartsWith(Texte.VerlZeichenProblemCaption))
 
         Kanalreihe("VerlaufWeg")
         File.Delete(Einstellungen.SpeicherPfad.Replace("\", "/") & "/VerlaufWeg.xls")
@@ -298,6 +318,7 @@ Public Class Verlauf
         Dim ordner As String = Einstellungen.SpeicherPfad.Replace("\", "/") & "/"
         File.Delete(ordner & "VerlaufProt_P.jpg")
         File.Delete(ordner & "VerlaufProt_1.jpg")
+        File.Delete(ordner & "VerlaufProt_2.jpg")
         Dim seit As Date = Now
         Dialogknopf("OK")
         Dialogknopf("OK")
@@ -307,6 +328,15 @@ Public Class Verlauf
                   End Sub)
         Assert.True(File.Exists(ordner & "VerlaufProt_P.jpg"))
         Assert.True(File.Exists(ordner & "VerlaufProt_1.jpg"))
-        Assert.Equal({"595 841", "595 841"}, Ausdrucke(seit, 2))
+        ' the image holds the protocol, not a blank page
+        Using bild As New Bitmap(ordner & "VerlaufProt_P.jpg")
+            Assert.Contains(Enumerable.Range(0, 100).SelectMany(Function(y) Enumerable.Range(0, 400).Select(Function(x) bild.GetPixel(x, y))), Function(p) p.R < 100)
+        End Using
+        ' a series without its peak's time and peak yet: the page is drawn to its end
+        Einstellungen.MaxZeitPunkt(1) = ""
+        Einstellungen.MaxTemp(1) = ""
+        Dialogknopf("OK")
+        Ausführen(Sub() Formulare.frmÜbersicht.Button2.PerformClick())
+        Assert.Equal({"595 841", "595 841", "595 841"}, Ausdrucke(seit, 3))
     End Sub
 End Class
