@@ -21,6 +21,10 @@ Friend Module Programm
             Exit Sub
         End If
         With Einstellungen
+            ' Mono's Reset sets back only the settings read so far in this process.
+            For Each eigenschaft As System.Configuration.SettingsProperty In .Properties
+                Dim gelesen As Object = .Item(eigenschaft.Name)
+            Next
             .Reset()
             .NeuStart = False
             .EinzelInstanz = False
