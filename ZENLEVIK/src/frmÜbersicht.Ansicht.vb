@@ -28,20 +28,16 @@ Partial Public Class frmÜbersicht
     Private Sub frmÜbersicht_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = "O" Or e.KeyChar = "o" Then
             Me.Cursor = Cursors.AppStarting
-            Dim einSetup As New Form
-
-            einSetup = frmSetup
-
             Me.Hide()
-            einSetup.Show()
+            frmSetup.Show()
         End If
 
     End Sub
 
     Private Sub frmÜbersicht_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' Layout is suspended twice here and at 88, and resumed at 130 and 152; the calls must
-        ' stay paired or layout stays suspended.
+        ' Layout is suspended twice here and resumed twice below; the calls must stay paired or
+        ' layout stays suspended.
         Me.SuspendLayout()
         Me.WindowState = FormWindowState.Maximized
         Me.Cursor = Cursors.AppStarting
@@ -78,7 +74,6 @@ Partial Public Class frmÜbersicht
         ' Controls are found by name plus channel number; a missing name returns Nothing and the
         ' chained lookup then throws.
         For zähler As Short = 1 To 8
-            ' Both values must be set; And evaluates both sides.
             If My.Settings.ProbenName(zähler) <> "" And My.Settings.MaxTemp(zähler) <> "" Then
 
                 pnlGesamt.Controls("pnlKanal" & zähler).Controls("txtMaxTemp" & zähler).Text = My.Settings.MaxTemp(zähler)
@@ -133,7 +128,6 @@ Partial Public Class frmÜbersicht
 
 
     Private Sub frmÜbersicht_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        ' Static, so one pen is created and reused on every paint.
         Static LinienStift As New Pen(Color.Gainsboro, 1)           'Linienstift
 
         If geLaden = False Then Exit Sub

@@ -4,11 +4,6 @@ Partial Public Class frmÜbersicht
 
 #Region "Formular- und Steuerelement-Deklarationen"
 
-    ''' <summary>
-    ''' The Windows Forms designer keeps this container. Components that are created with it are
-    ''' disposed with it, so a component added by hand outside the designer is not released through
-    ''' it.
-    ''' </summary>
     Private components As System.ComponentModel.IContainer
 
 #Region "Kanalübersicht"
@@ -52,10 +47,6 @@ Partial Public Class frmÜbersicht
     Friend WithEvents lblAktTemp1 As System.Windows.Forms.Label
     Friend WithEvents txtAktTemp1 As System.Windows.Forms.TextBox
 
-    ''' <summary>
-    ''' These short type names resolve only through an import of System.Windows.Forms. The fields
-    ''' above spell the namespace out in full.
-    ''' </summary>
     Friend WithEvents pnlStatus As Panel
     Friend WithEvents txtAktuell As TextBox
     Friend WithEvents txtZuletztGespeichert As TextBox
@@ -67,15 +58,7 @@ Partial Public Class frmÜbersicht
 #End Region
 #End Region
 
-    ''' <summary>
-    ''' These two flags are Public, so code outside this form can also set them.
-    ''' </summary>
     Public geLesen As Boolean
     Public geSpeichert As Boolean
-    ''' <summary>
-    ''' Short holds only -32768 to 32767. With integer overflow checks on, which is the Visual Basic
-    ''' default, arithmetic past that range throws an OverflowException instead of wrapping.
-    ''' </summary>
-    Private KanalNummer As Short
     Private DruckID As Short
 End Class

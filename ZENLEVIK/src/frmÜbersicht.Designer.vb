@@ -12,7 +12,7 @@ Partial Class frmÜbersicht
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.picUELogo = New System.Windows.Forms.PictureBox()
         Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btnProtokollKanal1 = New System.Windows.Forms.Button()
         Me.lblÜberschrift = New System.Windows.Forms.Label()
         Me.pnlKanal8 = New System.Windows.Forms.Panel()
         Me.lblAlarm8 = New System.Windows.Forms.Label()
@@ -214,12 +214,12 @@ Partial Class frmÜbersicht
         Me.ÜbersichtHilfe.SetShowHelp(Me.Button1, CType(resources.GetObject("Button1.ShowHelp"), Boolean))
         Me.Button1.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btnProtokollKanal1
         '
-        resources.ApplyResources(Me.Button2, "Button2")
-        Me.Button2.Name = "Button2"
-        Me.ÜbersichtHilfe.SetShowHelp(Me.Button2, CType(resources.GetObject("Button2.ShowHelp"), Boolean))
-        Me.Button2.UseVisualStyleBackColor = True
+        resources.ApplyResources(Me.btnProtokollKanal1, "btnProtokollKanal1")
+        Me.btnProtokollKanal1.Name = "btnProtokollKanal1"
+        Me.ÜbersichtHilfe.SetShowHelp(Me.btnProtokollKanal1, CType(resources.GetObject("btnProtokollKanal1.ShowHelp"), Boolean))
+        Me.btnProtokollKanal1.UseVisualStyleBackColor = True
         '
         'lblÜberschrift
         '
@@ -1520,7 +1520,7 @@ Partial Class frmÜbersicht
         Me.Controls.Add(Me.pnlStatus)
         Me.Controls.Add(Me.pnlGesamt)
         Me.Controls.Add(Me.lblÜberschrift)
-        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.btnProtokollKanal1)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.picUELogo)
         Me.DoubleBuffered = True

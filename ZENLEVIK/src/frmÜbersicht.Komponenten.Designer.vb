@@ -12,7 +12,7 @@ Partial Class frmÜbersicht
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents tmrPortError As System.Windows.Forms.Timer
     Friend WithEvents ÜbersichtHilfe As System.Windows.Forms.HelpProvider
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnProtokollKanal1 As System.Windows.Forms.Button
     Friend WithEvents lblÜberschrift As System.Windows.Forms.Label
     Friend WithEvents pnlGesamt As System.Windows.Forms.Panel
     Friend WithEvents pnlKanal8 As System.Windows.Forms.Panel

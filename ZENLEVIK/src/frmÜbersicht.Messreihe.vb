@@ -16,7 +16,7 @@ Partial Public Class frmÜbersicht
         maxSpeicher(ID) = 0
 
         KanalZeiger = ID
-        pnlGesamt.Controls("pnlKanal" & CStr(ID)).Controls("lblvorrRG" & CStr(ID)).Text = My.Resources.ÜSichtLBLVorrRG
+        pnlGesamt.Controls("pnlKanal" & ID).Controls("lblvorrRG" & ID).Text = My.Resources.ÜSichtLBLVorrRG
         Dim neu As New frmNeu
         Dim dRes As DialogResult = neu.ShowDialog
         neu.Dispose()
@@ -40,20 +40,20 @@ Partial Public Class frmÜbersicht
         ' abBruch is set by any of the three checks above. Only when none of them applies is the
         ' file created and the channel counted as active.
         If Not abBruch Then
-            With pnlGesamt.Controls("pnlKanal" & CStr(ID))
-                .Controls("txtAktTemp" & CStr(ID)).Text = ""
-                .Controls("txtMaxTemp" & CStr(ID)).Text = ""
-                .Controls("lblRestZeit" & CStr(ID)).Visible = True
-                .Controls("lblRestTage" & CStr(ID)).Visible = True
-                .Controls("lblRestHMin" & CStr(ID)).Visible = True
-                .Controls("txtRestTage" & CStr(ID)).Visible = True
-                .Controls("txtRestHMin" & CStr(ID)).Visible = True
+            With pnlGesamt.Controls("pnlKanal" & ID)
+                .Controls("txtAktTemp" & ID).Text = ""
+                .Controls("txtMaxTemp" & ID).Text = ""
+                .Controls("lblRestZeit" & ID).Visible = True
+                .Controls("lblRestTage" & ID).Visible = True
+                .Controls("lblRestHMin" & ID).Visible = True
+                .Controls("txtRestTage" & ID).Visible = True
+                .Controls("txtRestHMin" & ID).Visible = True
             End With
             'Neue Messerie beginnen
             IO.File.Create(My.Settings.SpeicherPfad & "\" & NeuerName & ".xls").Close()
-            pnlGesamt.Controls("pnlKanal" & CStr(ID)).Controls("txtBezeichnung" & CStr(ID)).Text = NeuerName
+            pnlGesamt.Controls("pnlKanal" & ID).Controls("txtBezeichnung" & ID).Text = NeuerName
             Dim Pfad As String = My.Settings.SpeicherPfad & "\" & NeuerName & ".xls"
-            ToolTip1.SetToolTip(pnlGesamt.Controls("pnlKanal" & CStr(ID)).Controls("txtBezeichnung" & CStr(ID)), Pfad)
+            ToolTip1.SetToolTip(pnlGesamt.Controls("pnlKanal" & ID).Controls("txtBezeichnung" & ID), Pfad)
             My.Settings.ProbenName(ID) = NeuerName
             ' ProbenEnde holds the start time plus ten days; beendeMessreihe subtracts the ten
             ' days again to get the start time back.
@@ -109,7 +109,7 @@ Partial Public Class frmÜbersicht
 
         ' This restores the alarm label's normal look after abSchluss switched it to the finished
         ' style.
-        With CType(pnlGesamt.Controls("pnlKanal" & CStr(ID)).Controls("lblAlarm" & CStr(ID)), Label)
+        With CType(pnlGesamt.Controls("pnlKanal" & ID).Controls("lblAlarm" & ID), Label)
             .BackColor = System.Drawing.Color.LightYellow
             .ForeColor = Color.Red
             .BorderStyle = BorderStyle.None
@@ -127,15 +127,15 @@ Partial Public Class frmÜbersicht
 
         maxSpeicher(ID) = 0
 
-        With pnlGesamt.Controls("pnlKanal" & CStr(ID))
-            .Controls("lblRestZeit" & CStr(ID)).Visible = False
-            .Controls("lblRestTage" & CStr(ID)).Visible = False
-            .Controls("lblRestHMin" & CStr(ID)).Visible = False
-            .Controls("txtRestTage" & CStr(ID)).Visible = False
-            .Controls("txtRestHMin" & CStr(ID)).Visible = False
+        With pnlGesamt.Controls("pnlKanal" & ID)
+            .Controls("lblRestZeit" & ID).Visible = False
+            .Controls("lblRestTage" & ID).Visible = False
+            .Controls("lblRestHMin" & ID).Visible = False
+            .Controls("txtRestTage" & ID).Visible = False
+            .Controls("txtRestHMin" & ID).Visible = False
 
-            .Controls("txtAktTemp" & CStr(ID)).Text = ""
-            .Controls("txtMaxTemp" & CStr(ID)).Text = ""
+            .Controls("txtAktTemp" & ID).Text = ""
+            .Controls("txtMaxTemp" & ID).Text = ""
         End With
     End Sub
     ''' <summary>
@@ -143,25 +143,25 @@ Partial Public Class frmÜbersicht
     ''' and the grade label switches from provisional to final.
     ''' </summary>
     Private Sub abSchluss(ByVal ID As Short)
-        With CType(pnlGesamt.Controls("pnlKanal" & CStr(ID)).Controls("lblAlarm" & CStr(ID)), Label)
+        With CType(pnlGesamt.Controls("pnlKanal" & ID).Controls("lblAlarm" & ID), Label)
             .BackColor = Color.Yellow
             .ForeColor = Color.Black
             .BorderStyle = BorderStyle.FixedSingle
             .Visible = True
         End With
-        With CType(pnlGesamt.Controls("pnlKanal" & CStr(ID)).Controls("lblvorrRG" & CStr(ID)), Label)
+        With CType(pnlGesamt.Controls("pnlKanal" & ID).Controls("lblvorrRG" & ID), Label)
             .Text = My.Resources.ÜSichtLBLRG
         End With
-        With pnlGesamt.Controls("pnlKanal" & CStr(ID))
-            .Controls("lblRestZeit" & CStr(ID)).Visible = False
-            .Controls("lblRestTage" & CStr(ID)).Visible = False
-            .Controls("lblRestHMin" & CStr(ID)).Visible = False
-            .Controls("txtRestTage" & CStr(ID)).Visible = False
-            .Controls("txtRestHMin" & CStr(ID)).Visible = False
+        With pnlGesamt.Controls("pnlKanal" & ID)
+            .Controls("lblRestZeit" & ID).Visible = False
+            .Controls("lblRestTage" & ID).Visible = False
+            .Controls("lblRestHMin" & ID).Visible = False
+            .Controls("txtRestTage" & ID).Visible = False
+            .Controls("txtRestHMin" & ID).Visible = False
         End With
     End Sub
     Private Sub Messwerte()
-        Dim Alarme As Boolean = False, AlarmGesamt As Boolean = False
+        Dim KanalAlarm As Boolean = False, AlarmGesamt As Boolean = False
         Dim RückGabe(8) As String
         Dim nochKanal As Boolean = False
         Dim message As Boolean = False
@@ -196,7 +196,7 @@ Partial Public Class frmÜbersicht
                                 If My.Settings.AbSchluss(n + 1) = "0" Or My.Settings.AbSchluss(n + 1) = "" Then
                                     ' Channels are addressed 0 to 7 on the wire, while settings
                                     ' use 1 to 8. The reply for channel n+1 lands in RückGabe(n).
-                                    .Write("(" & CStr(n) & "?)")
+                                    .Write("(" & n & "?)")
                                     System.Threading.Thread.Sleep(500)
                                     RückGabe(n) = .ReadExisting
                                 End If
@@ -243,16 +243,16 @@ Partial Public Class frmÜbersicht
                     ' Only readings from 1 to 105 inclusive count as plausible. Anything else
                     ' marks the channel as in alarm and leaves both stored peaks unchanged.
                     If AbleseWert(n) < 1 Or AbleseWert(n) > 105 Then
-                        Alarme = True
-                        pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtAktTemp" & CStr(n)).Text = "???"
-                        pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("lblAlarm" & CStr(n)).Visible = True
+                        KanalAlarm = True
+                        pnlGesamt.Controls("pnlKanal" & n).Controls("txtAktTemp" & n).Text = "???"
+                        pnlGesamt.Controls("pnlKanal" & n).Controls("lblAlarm" & n).Visible = True
                         tmrAlarm.Start()
                         txtAktuell.Text = My.Resources.ÜSichtTXTAktuellError1 & n & My.Resources.ÜSichtTXTAktuellError2
                     Else
-                        Alarme = False
-                        pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtAktTemp" & CStr(n)).Text = CStr(AbleseWert(n))
-                        If pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtMaxTemp" & CStr(n)).Text = "" Then pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtMaxTemp" & CStr(n)).Text = "0"
-                        pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("lblAlarm" & CStr(n)).Visible = False
+                        KanalAlarm = False
+                        pnlGesamt.Controls("pnlKanal" & n).Controls("txtAktTemp" & n).Text = CStr(AbleseWert(n))
+                        If pnlGesamt.Controls("pnlKanal" & n).Controls("txtMaxTemp" & n).Text = "" Then pnlGesamt.Controls("pnlKanal" & n).Controls("txtMaxTemp" & n).Text = "0"
+                        pnlGesamt.Controls("pnlKanal" & n).Controls("lblAlarm" & n).Visible = False
                         If My.Settings.MaxTemp(n) = "" Then My.Settings.MaxTemp(n) = "0"
                         ' maxSpeicher tracks the peak since the last save and is reset by
                         ' DatenSpeichern. MaxTemp tracks the peak of the whole series, is saved as
@@ -264,15 +264,15 @@ Partial Public Class frmÜbersicht
                         End If
                         My.Settings.Save()
 
-                        pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtMaxTemp" & CStr(n)).Text = My.Settings.MaxTemp(n)
-                        pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtvorrRG" & CStr(n)).Text = RotteGrad(My.Settings.MaxTemp(n))
+                        pnlGesamt.Controls("pnlKanal" & n).Controls("txtMaxTemp" & n).Text = My.Settings.MaxTemp(n)
+                        pnlGesamt.Controls("pnlKanal" & n).Controls("txtvorrRG" & n).Text = RotteGrad(My.Settings.MaxTemp(n))
                     End If
-                    Alarm(n) = Alarme
-                    If Alarme Then AlarmGesamt = True
-                    pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("lblKanal" & CStr(n)).ForeColor = IIf(Alarme, Color.Red, Color.Black)
-                    pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtAktTemp" & CStr(n)).ForeColor = IIf(Alarme, Color.Red, Color.Black)
-                    pnlGesamt.Controls("pnlKanal" & CStr(n)).Controls("txtMaxTemp" & CStr(n)).ForeColor = IIf(Alarme, Color.Red, Color.Black)
-                    ToolTip1.SetToolTip(pnlGesamt.Controls("pnlKanal" & CStr(n)), IIf(Alarme, My.Resources.ÜSichtPNLKanalTTipError, My.Resources.ÜSichtLBLKanal & " " & CStr(n) & My.Resources.ÜSichtPNLKanalTTip))
+                    Alarm(n) = KanalAlarm
+                    If KanalAlarm Then AlarmGesamt = True
+                    pnlGesamt.Controls("pnlKanal" & n).Controls("lblKanal" & n).ForeColor = IIf(KanalAlarm, Color.Red, Color.Black)
+                    pnlGesamt.Controls("pnlKanal" & n).Controls("txtAktTemp" & n).ForeColor = IIf(KanalAlarm, Color.Red, Color.Black)
+                    pnlGesamt.Controls("pnlKanal" & n).Controls("txtMaxTemp" & n).ForeColor = IIf(KanalAlarm, Color.Red, Color.Black)
+                    ToolTip1.SetToolTip(pnlGesamt.Controls("pnlKanal" & n), IIf(KanalAlarm, My.Resources.ÜSichtPNLKanalTTipError, My.Resources.ÜSichtLBLKanal & " " & n & My.Resources.ÜSichtPNLKanalTTip))
                     txtAktuell.ForeColor = IIf(AlarmGesamt, Color.Red, Color.Black)
                 End If
             End If
@@ -282,7 +282,7 @@ Partial Public Class frmÜbersicht
         End If
     End Sub
     Private Sub DatenSpeichern()
-        Dim bnichts As Boolean = False
+        Dim geschrieben As Boolean = False
         For n As Short = 1 To 8
             ' AbSchluss "1" marks a finished channel. "0" or empty means it is still recording.
             If My.Settings.ProbenName(n) <> "" And My.Settings.AbSchluss(n) <> "1" Then
@@ -315,11 +315,11 @@ Partial Public Class frmÜbersicht
                 End Try
                 ' The interval peak is reset even when writing failed, so that interval's peak is
                 ' not written later.
-                maxSpeicher(n) = Nothing
-                bnichts = True
+                maxSpeicher(n) = 0
+                geschrieben = True
             End If
         Next n
-        If bnichts = True Then
+        If geschrieben = True Then
             ' The time is only updated when at least one channel was written.
             txtZuletztGespeichert.Text = Format(Now, "T")
         End If

@@ -4,8 +4,6 @@ Imports System.IO
 Partial Public Class frmÜbersicht
     Inherits System.Windows.Forms.Form
 
-    ' CopyFromScreen-kopiert sind, auf ein Blatt Papier transferiert.
-
     ' DIE DRUCKPROZEDUR:
 
 
@@ -51,17 +49,17 @@ Partial Public Class frmÜbersicht
 
 
         ' 1a. Image auf A4 vergrößern:      a. durch Kopie vom standard-ProgrammIcon (ÜBER mBitmap!)
-        Dim dfButton = New Bitmap(mBitmap, CInt(1120), CInt(760))
+        Dim ProtokollBild = New Bitmap(mBitmap, 1120, 760)
         ' The white fill covers 1280 x 1024, larger than the 1120 x 760 bitmap. The excess is
         ' clipped, so the whole image turns white.
-        Dim dfG = Graphics.FromImage(dfButton)
+        Dim BildGrafik = Graphics.FromImage(ProtokollBild)
         ' ...und auf weiß schalten, sonst wird's schwarz!
-        dfG.FillRectangle(Brushes.White, 0, 0, 1280, 1024)
+        BildGrafik.FillRectangle(Brushes.White, 0, 0, 1280, 1024)
 
 
         ' 1b. frisch zeichnen (jeweils neu machen müssen!)
         starteProtokollDruck()
-        ZeichneProtokoll(dfG)
+        ZeichneProtokoll(BildGrafik)
 
         ' 2. zu druckendes File (Bild) definieren: irgendwelche Infos noch nötig? = NEIN!
         Dim sPfad As String = My.Settings.SpeicherPfad & "\" & sProbeName & "_P" & sNameEnde
@@ -78,15 +76,15 @@ Partial Public Class frmÜbersicht
 
         ' 3. das Bild speichern
         Try
-            dfButton.Save(sPfad.Replace("\", Path.DirectorySeparatorChar), ImgFormat)
+            ProtokollBild.Save(sPfad.Replace("\", Path.DirectorySeparatorChar), ImgFormat)
 
         Catch ex As Exception
             MessageBox.Show(My.Resources.VerlImgSaveErrorText, My.Resources.VerlImgSaveErrorCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' Disposed whether or not the save failed, since the Catch does not leave the method.
-        dfG.Dispose()               ' und alles, was wir als Image-Bereich gebraucht hatten, haben wir wieder 
-        dfButton.Dispose()          ' aufgeräumt, weil wir es im PrintDocument nicht mehr benötigen!
+        BildGrafik.Dispose()               ' und alles, was wir als Image-Bereich gebraucht hatten, haben wir wieder 
+        ProtokollBild.Dispose()          ' aufgeräumt, weil wir es im PrintDocument nicht mehr benötigen!
 
     End Sub
 
@@ -97,29 +95,27 @@ Partial Public Class frmÜbersicht
     ''' </summary>
     Sub starteProtokollDruck()          ' aufs Protokoll 
 
-        Dim okG = Me.CreateGraphics         ' Graphic wird als EigenschaftsVariable des Moduls bekanntgemacht.
-        Dim dfDrucker As String = My.Settings.Drucker       ' falls neuer Drucker zugewiesen wurde über geänderte Settings
+        Dim Drucker As String = My.Settings.Drucker       ' falls neuer Drucker zugewiesen wurde über geänderte Settings
         ' durch Kopieren auf Zwischenspeicher entsteht von vorherigem Bild: eins, bei dem der Inhalt leer ist!!!
 
         Dim mPrint = New Printing.PrintDocument
 
         ' Or evaluates both sides. Comparing Nothing with "" is True for strings in VB, so a
         ' missing setting does not throw here.
-        If IsNothing(dfDrucker) Or dfDrucker = "" Then
+        If IsNothing(Drucker) Or Drucker = "" Then
             If dlgDrucken.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The chosen printer is used for this print only and is not written back to the
                 ' settings.
-                dfDrucker = dlgDrucken.PrinterSettings.PrinterName
+                Drucker = dlgDrucken.PrinterSettings.PrinterName
             Else
                 MessageBox.Show(My.Resources.VerlDLGDruckenText, My.Resources.VerlDLGDruckenCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                okG.Dispose()
                 Exit Sub
             End If
         End If
 
 
         With mPrint
-            .PrinterSettings.PrinterName = dfDrucker          ' 1. Druckernamen einsetzen
+            .PrinterSettings.PrinterName = Drucker          ' 1. Druckernamen einsetzen
             ' The document name takes the sample name of DruckID, the channel the page body prints.
             .DocumentName = My.Resources.ÜSichtProtPrüfprotokoll & " - " & My.Settings.ProbenName(DruckID)                ' Kanal mit Probenname!: Document-Name!
             .DefaultPageSettings.Landscape = False              ' LandscapeModus ist immer False
@@ -129,7 +125,6 @@ Partial Public Class frmÜbersicht
         End With
 
         mPrint.Print()                                      ' 4. Druck losschicken!
-        okG.Dispose()
 
     End Sub
 
@@ -167,7 +162,7 @@ Partial Public Class frmÜbersicht
         Dim ft As New Font("Arial", 9)
         Dim ft2 As New Font("Courier New", 11)
         Dim wbrSchwarz As New SolidBrush(Color.Black)
-        Dim Prefix As String = "Musterfirma Messtechnik AG"
+        Dim Zeile As String = "Musterfirma Messtechnik AG"
         Dim sf As New StringFormat()
 
         Dim Left As Integer = 20
@@ -183,15 +178,15 @@ Partial Public Class frmÜbersicht
         ' ------------------------------------------------------------------------------------------------------------------
 
         sf.Alignment = StringAlignment.Near
-        g.DrawString(Prefix, ft, wbrSchwarz, Left, 15, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, Left, 15, sf)
 
         ' Firmenzeile rechts oben
         ' ------------------------------------------------------------------------------------------------------------------
 
-        Prefix = "Rottegrad-Messsystem RM 82"
+        Zeile = "Rottegrad-Messsystem RM 82"
         sf.Alignment = StringAlignment.Far
         ' With Far alignment and a point instead of a rectangle, the text ends at x = 185.
-        g.DrawString(Prefix, ft, wbrSchwarz, 185, 15, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, 185, 15, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
@@ -199,13 +194,13 @@ Partial Public Class frmÜbersicht
         ' Überschrift Prüfprotokoll Rottegradbestimmung:
         ' ------------------------------------------------------------------------------------------------------------------
         ft = New Font("Arial", 18)
-        Prefix = My.Resources.ÜSichtProtPrüfprotokoll
+        Zeile = My.Resources.ÜSichtProtPrüfprotokoll
         sf.Alignment = StringAlignment.Center
         ' Centre alignment at x = 105 puts the heading in the middle of the 210 mm page.
-        g.DrawString(Prefix, ft, wbrSchwarz, 105, 27, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, 105, 27, sf)
 
-        Prefix = My.Resources.ÜSichtProtRottegradbestimmung
-        g.DrawString(Prefix, ft, wbrSchwarz, 105, 36, sf)
+        Zeile = My.Resources.ÜSichtProtRottegradbestimmung
+        g.DrawString(Zeile, ft, wbrSchwarz, 105, 36, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
@@ -217,82 +212,82 @@ Partial Public Class frmÜbersicht
 
         sf.Alignment = StringAlignment.Near               ' linksbündig ausgerichtet
 
-        Prefix = My.Resources.ÜSichtProtPrüfmittel               ' Prüfmittel:
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 54, sf)
+        Zeile = My.Resources.ÜSichtProtPrüfmittel               ' Prüfmittel:
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 54, sf)
 
-        Prefix = "RottegradMesssystem RM 82"         ' RottegradMesssystem RM 82
+        Zeile = "RottegradMesssystem RM 82"         ' RottegradMesssystem RM 82
         ' Values sit 1 mm above their label, 53 against 54. Keep this offset when moving a row.
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 53, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 53, sf)
 
-        Prefix = My.Resources.ÜSichtProtHersteller               ' Hersteller:
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 60, sf)
+        Zeile = My.Resources.ÜSichtProtHersteller               ' Hersteller:
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 60, sf)
 
-        Prefix = "Musterfirma Messtechnik AG"         ' Hersteller-Info
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 59, sf)
+        Zeile = "Musterfirma Messtechnik AG"         ' Hersteller-Info
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 59, sf)
 
-        Prefix = My.Resources.ÜSichtProtSeriennummer               ' Seriennummer
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 66, sf)
+        Zeile = My.Resources.ÜSichtProtSeriennummer               ' Seriennummer
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 66, sf)
 
-        Prefix = My.Settings.SerienNummer
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 65, sf)
+        Zeile = My.Settings.SerienNummer
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 65, sf)
 
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' 2.       Messfühler-Nr. | Messkanal
         ' ------------------------------------------------------------------------------------------------------------------
 
-        Prefix = My.Resources.ÜSichtProtMessfühler & "-" & My.Resources.ÜSichtProtNr & " | " & My.Resources.ÜSichtProtMesskanal
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 72, sf)
+        Zeile = My.Resources.ÜSichtProtMessfühler & "-" & My.Resources.ÜSichtProtNr & " | " & My.Resources.ÜSichtProtMesskanal
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 72, sf)
         ' Nothing gives a dotted line, an empty entry gives "./. | " plus channel, anything else
         ' gives number plus channel. The channel text is joined to the number without a space.
         If IsNothing(My.Settings.MessFühlerNr(DruckID)) Then
-            Prefix = ".........................................."
+            Zeile = ".........................................."
         ElseIf My.Settings.MessFühlerNr(DruckID) = "" Then
-            Prefix = "./. | " & My.Resources.ÜSichtProtKanal & DruckID
+            Zeile = "./. | " & My.Resources.ÜSichtProtKanal & DruckID
         Else
-            Prefix = My.Settings.MessFühlerNr(DruckID) & " | " & My.Resources.ÜSichtProtKanal & DruckID
+            Zeile = My.Settings.MessFühlerNr(DruckID) & " | " & My.Resources.ÜSichtProtKanal & DruckID
         End If
 
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 71, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 71, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' 3.       verantw. Prüfer: .................             Glas               
         ' ------------------------------------------------------------------------------------------------------------------
 
-        Prefix = My.Resources.ÜSichtProtverantwPrüfer                    ' verantw. Prüfer:         Glas
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 83, sf)
+        Zeile = My.Resources.ÜSichtProtverantwPrüfer                    ' verantw. Prüfer:         Glas
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 83, sf)
 
-        Prefix = ".........................................."
+        Zeile = ".........................................."
         ' In VB, Nothing <> "" is False, so a missing entry also leaves the dotted line.
         If My.Settings.VerantwPrüfer(DruckID) <> "" Then
-            Prefix = My.Settings.VerantwPrüfer(DruckID)
+            Zeile = My.Settings.VerantwPrüfer(DruckID)
         End If
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 82, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 82, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' 5.       Auftrags Nummer: ........                      017        
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtAuftrNummer
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 89, sf)
+        Zeile = My.Resources.ÜSichtProtAuftrNummer
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 89, sf)
 
-        Prefix = ".........................................."
+        Zeile = ".........................................."
         If My.Settings.AuftragsNummer(DruckID) <> "" Then
-            Prefix = My.Settings.AuftragsNummer(DruckID)
+            Zeile = My.Settings.AuftragsNummer(DruckID)
         End If
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 88, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 88, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' 6.       Probenahme: ........                      ??????????       
         ' ...............time...................
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtProbenahme
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 95, sf)
+        Zeile = My.Resources.ÜSichtProtProbenahme
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 95, sf)
 
-        Prefix = ".........................................."
+        Zeile = ".........................................."
         If My.Settings.ProbeNahme(DruckID) <> "" Then
-            Prefix = My.Settings.ProbeNahme(DruckID)
+            Zeile = My.Settings.ProbeNahme(DruckID)
         End If
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 94, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 94, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
@@ -300,25 +295,25 @@ Partial Public Class frmÜbersicht
         ' 7.       Probeneingang: ........                          ??????????       
         ' .............time...................
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtProbeneingang
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 101, sf)
+        Zeile = My.Resources.ÜSichtProtProbeneingang
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 101, sf)
 
-        Prefix = ".........................................."
+        Zeile = ".........................................."
         If My.Settings.ProbenEingang(DruckID) <> "" Then
-            Prefix = My.Settings.ProbenEingang(DruckID)
+            Zeile = My.Settings.ProbenEingang(DruckID)
         End If
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 100, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 100, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' 8.       Probenbezeichnung:                     Abfall-MA-Versuch H2O-Fugel       -mit Zusätzen ......
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtProbenbezeichnung
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 115, sf)
+        Zeile = My.Resources.ÜSichtProtProbenbezeichnung
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 115, sf)
 
-        Prefix = My.Settings.ProbenName(DruckID)
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 114, sf)
+        Zeile = My.Settings.ProbenName(DruckID)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 114, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
@@ -326,18 +321,18 @@ Partial Public Class frmÜbersicht
         ' 9.       Start MW-Aufnahme:       ...........................          ??????????       
         ' ..................13. 08. 2010 ...........          14:00 ..........
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtStartMWAufn
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 123, sf)
+        Zeile = My.Resources.ÜSichtProtStartMWAufn
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 123, sf)
 
-        Prefix = "./."
+        Zeile = "./."
         If My.Settings.ProbenEnde(DruckID) <> "" Then
             ' The start is derived as the stored end minus 10 days, e.g. an end on day 20 at 14:00
             ' gives day 10 at 14:00. CDate and the date-to-text conversion both follow the current
             ' culture.
-            Prefix = CDate(My.Settings.ProbenEnde(DruckID)).AddDays(-10)
+            Zeile = CDate(My.Settings.ProbenEnde(DruckID)).AddDays(-10)
         End If
 
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 122, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 122, sf)
 
 
         ' ------------------------------------------------------------------------------------------------------------------
@@ -346,97 +341,97 @@ Partial Public Class frmÜbersicht
         ' 10.       Ende MW-Aufnahme:       ...........................          ??????????       
         ' ..................13. 08. 2010 ...........          14:00 ..........
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtEndeMWAufn
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 131, sf)
+        Zeile = My.Resources.ÜSichtProtEndeMWAufn
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 131, sf)
 
-        Prefix = "./."
+        Zeile = "./."
         If My.Settings.ProbenAbschlussZeit(DruckID) <> "" Then
             ' An empty entry keeps "./."; anything else must parse as a date in the current
             ' culture.
-            Prefix = CDate(My.Settings.ProbenAbschlussZeit(DruckID))
+            Zeile = CDate(My.Settings.ProbenAbschlussZeit(DruckID))
         End If
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 130, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 130, sf)
 
-        Prefix = My.Settings.ProbenAbschlussGrund(DruckID)          ' Grund Abschluß
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 138, sf)
+        Zeile = My.Settings.ProbenAbschlussGrund(DruckID)          ' Grund Abschluß
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 138, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' 11.       Max. Temp:       ..................         ??????°C       
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtMaxTemp
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 151, sf)
+        Zeile = My.Resources.ÜSichtProtMaxTemp
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 151, sf)
 
-        Prefix = My.Settings.MaxTemp(DruckID) & "°C"
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 150, sf)
+        Zeile = My.Settings.MaxTemp(DruckID) & "°C"
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 150, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' 12.       Max. erreicht nach ----- ..........          Tagen ??? Stunden       
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtErreichtnach
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 159, sf)
+        Zeile = My.Resources.ÜSichtProtErreichtnach
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 159, sf)
 
         ' Time from the derived start to the peak, e.g. start day 10 14:00 and peak day 13 20:30
         ' give 3 d, 6 h + 30 min. An empty MaxZeitPunkt or ProbenEnde keeps "./.", as the start
         ' above does.
-        Prefix = "./."
+        Zeile = "./."
         If My.Settings.MaxZeitPunkt(DruckID) <> "" And My.Settings.ProbenEnde(DruckID) <> "" Then
             Dim MaxZeit As TimeSpan = CDate(My.Settings.MaxZeitPunkt(DruckID)) - CDate(My.Settings.ProbenEnde(DruckID)).AddDays(-10)
 
             ' Only the days, hours and minutes components are shown, and seconds are dropped. A peak
             ' before the start gives negative parts.
-            Prefix = MaxZeit.Days & " d, "
-            Prefix = Prefix & MaxZeit.Hours & " h + "
-            Prefix = Prefix & MaxZeit.Minutes & " min."
+            Zeile = MaxZeit.Days & " d, "
+            Zeile = Zeile & MaxZeit.Hours & " h + "
+            Zeile = Zeile & MaxZeit.Minutes & " min."
         End If
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 158, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 158, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' 13.       Ergebnis:                                        Rottegrad ?? (unter Berücksichtigung Umgebungstemperatur)
         ' ------------------------------------------------------------------------------------------------------------------
-        Prefix = My.Resources.ÜSichtProtErgebnis
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 173, sf)
+        Zeile = My.Resources.ÜSichtProtErgebnis
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 173, sf)
 
         ft = New Font("Arial", 16, FontStyle.Bold)
         ' CDec parses MaxTemp with the current culture's decimal separator; an empty entry gives
         ' "./." as grade.
-        Prefix = My.Resources.ÜSichtProtRottegrad & " ./."
-        If My.Settings.MaxTemp(DruckID) <> "" Then Prefix = My.Resources.ÜSichtProtRottegrad & " " & RotteGrad(CDec(My.Settings.MaxTemp(DruckID)))
+        Zeile = My.Resources.ÜSichtProtRottegrad & " ./."
+        If My.Settings.MaxTemp(DruckID) <> "" Then Zeile = My.Resources.ÜSichtProtRottegrad & " " & RotteGrad(CDec(My.Settings.MaxTemp(DruckID)))
 
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 170, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 170, sf)
 
 
         ' ------------------------------------------------------------------------------------------------------------------
 
         ft = New Font("Arial", 12)
-        Prefix = My.Resources.ÜSichtProtSpeicherpfad
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 187, sf)
+        Zeile = My.Resources.ÜSichtProtSpeicherpfad
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 187, sf)
 
         ft = New Font("Arial", 11, FontStyle.Regular)
         ' The path is built from the sample name only and is not checked for existence.
-        Prefix = My.Settings.SpeicherPfad & "\" & My.Settings.ProbenName(DruckID) & ".xls"
+        Zeile = My.Settings.SpeicherPfad & "\" & My.Settings.ProbenName(DruckID) & ".xls"
         ' Excel-Datei anspr.
-        g.DrawString(Prefix, ft, wbrSchwarz, xEinzug, 187, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, xEinzug, 187, sf)
 
         ft = New Font("Arial", 13)
-        Prefix = My.Resources.ÜSichtProtOrt & " .................."          ' Ort für eigene Eintragung
-        g.DrawString(Prefix, ft2, wbrSchwarz, Left, 203, sf)
+        Zeile = My.Resources.ÜSichtProtOrt & " .................."          ' Ort für eigene Eintragung
+        g.DrawString(Zeile, ft2, wbrSchwarz, Left, 203, sf)
 
         ' The short date of the current culture at drawing time, not a measurement date.
-        Prefix = My.Resources.ÜSichtProtDatum & " " & Format(Now, "d")      ' Datum von heute
-        g.DrawString(Prefix, ft2, wbrSchwarz, xEinzug, 203, sf)
+        Zeile = My.Resources.ÜSichtProtDatum & " " & Format(Now, "d")      ' Datum von heute
+        g.DrawString(Zeile, ft2, wbrSchwarz, xEinzug, 203, sf)
 
         sf.Alignment = StringAlignment.Center
-        Prefix = ".........................."                                  ' Unterschriftsfeld
-        g.DrawString(Prefix, ft2, wbrSchwarz, 75, 225, sf)
+        Zeile = ".........................."                                  ' Unterschriftsfeld
+        g.DrawString(Zeile, ft2, wbrSchwarz, 75, 225, sf)
 
-        Prefix = My.Resources.ÜSichtProtUnterschrift
-        g.DrawString(Prefix, ft2, wbrSchwarz, 75, 230, sf)
+        Zeile = My.Resources.ÜSichtProtUnterschrift
+        g.DrawString(Zeile, ft2, wbrSchwarz, 75, 230, sf)
 
         ft = New Font("Arial", 9)
 
@@ -456,29 +451,29 @@ Partial Public Class frmÜbersicht
         sf.Alignment = StringAlignment.Far                  ' "rechtsbündig"  
 
         ' Firmenzeile rechts unten
-        Prefix = "Musterfirma Messtechnik AG"
+        Zeile = "Musterfirma Messtechnik AG"
         ' The footer lines are right-aligned at x = 185, about 4 mm apart.
-        g.DrawString(Prefix, ft, wbrSchwarz, 185, 245, sf)  ' Firma unten am Ende des Textes
-        Prefix = "Ingenieurgesellschaft"
-        g.DrawString(Prefix, ft, wbrSchwarz, 185, 249, sf)
-        Prefix = "Musterstraße 1"
-        g.DrawString(Prefix, ft, wbrSchwarz, 185, 252, sf)
-        Prefix = "D-00000 MUSTERSTADT"
-        g.DrawString(Prefix, ft, wbrSchwarz, 185, 256, sf)
-        Prefix = "http://www.musterfirma.example/"                  ' Information unten am Seitenende
-        g.DrawString(Prefix, ft, wbrSchwarz, 185, 264, sf)
+        g.DrawString(Zeile, ft, wbrSchwarz, 185, 245, sf)  ' Firma unten am Ende des Textes
+        Zeile = "Ingenieurgesellschaft"
+        g.DrawString(Zeile, ft, wbrSchwarz, 185, 249, sf)
+        Zeile = "Musterstraße 1"
+        g.DrawString(Zeile, ft, wbrSchwarz, 185, 252, sf)
+        Zeile = "D-00000 MUSTERSTADT"
+        g.DrawString(Zeile, ft, wbrSchwarz, 185, 256, sf)
+        Zeile = "http://www.musterfirma.example/"                  ' Information unten am Seitenende
+        g.DrawString(Zeile, ft, wbrSchwarz, 185, 264, sf)
 
 
         ' Fusszeile mit "Prüfprotokoll"
         ' ------------------------------------------------------------------------------------------------------------------
         sf.Alignment = StringAlignment.Near               ' linksbündig ausgerichtet
-        Prefix = "Prüfprotokoll Rottegradbestimmung"
-        g.DrawString(Prefix, ft, wbrSchwarz, Left, 275, sf)
+        Zeile = "Prüfprotokoll Rottegradbestimmung"
+        g.DrawString(Zeile, ft, wbrSchwarz, Left, 275, sf)
 
         sf.Alignment = StringAlignment.Far                  ' wieder "rechtsbündig"  
         ' The total follows AusdruckAmEnde; this routine itself draws only this one page.
-        Prefix = "Seite 1 von " & IIf(My.Settings.AusdruckAmEnde, "2", "1")
-        g.DrawString(Prefix, ft, wbrSchwarz, 185, 275, sf)
+        Zeile = "Seite 1 von " & IIf(My.Settings.AusdruckAmEnde, "2", "1")
+        g.DrawString(Zeile, ft, wbrSchwarz, 185, 275, sf)
 
         ' ------------------------------------------------------------------------------------------------------------------
 
@@ -501,19 +496,19 @@ Partial Public Class frmÜbersicht
         Dim ImgFormat As System.Drawing.Imaging.ImageFormat = Imaging.ImageFormat.Bmp       ' d.h. das Image ist immer aus 
         Dim sNameEnde As String = ".bmp"
 
-        Dim Button = New Bitmap(mImage, 760, 1075)
+        Dim ProtokollBild = New Bitmap(mImage, 760, 1075)
         ' ZeichneProtokoll switches this Graphics to millimetres, so the page scale follows the
         ' bitmap's resolution.
-        Dim G = Graphics.FromImage(Button)
+        Dim BildGrafik = Graphics.FromImage(ProtokollBild)
 
         ' ...und auf weiß schalten, sonst wird's schwarz!
-        G.FillRectangle(Brushes.White, 0, 0, 760, 1075)
+        BildGrafik.FillRectangle(Brushes.White, 0, 0, 760, 1075)
 
         '----------------------------------------------------------
         ' 2. Graphic in G nun zeichnen
         ' ------------------------------------------------------------------------------------------------------------------
 
-        ZeichneProtokoll(G)
+        ZeichneProtokoll(BildGrafik)
 
         ' ------------------------------------------------------------------------------------------------------------------
         ' ------------------------------------------------------------------------------------------------------------------
@@ -525,7 +520,7 @@ Partial Public Class frmÜbersicht
         Dim sPfad As String = My.Settings.SpeicherPfad & "\" & sProbeName & sNameEnde
 
         Try
-            Button.Save(sPfad.Replace("\", Path.DirectorySeparatorChar), ImgFormat)
+            ProtokollBild.Save(sPfad.Replace("\", Path.DirectorySeparatorChar), ImgFormat)
             MessageBox.Show("""" _
                             & sProbeName & sNameEnde _
                             & My.Resources.VerlImgSavedText1 _
@@ -539,12 +534,12 @@ Partial Public Class frmÜbersicht
         End Try
 
         ' Runs after either branch, so the bitmap is freed even when saving failed.
-        G.Dispose()
-        Button.Dispose()
+        BildGrafik.Dispose()
+        ProtokollBild.Dispose()
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnProtokollKanal1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProtokollKanal1.Click
         ' Always channel 1 from this button.
         DruckID = 1
         ProtokollImgDruck()     ' seit VB.Net 2010
@@ -566,14 +561,14 @@ Partial Public Class frmÜbersicht
 
         If Control.ModifierKeys = Keys.Control Then
 
-            Dim DatenZeile As String
-            DatenZeile = InputBox("An welchem Messkanal müssen die Daten aktualisiert werden?")
+            Dim KanalEingabe As String
+            KanalEingabe = InputBox("An welchem Messkanal müssen die Daten aktualisiert werden?")
             ' One retry, then the edit is cancelled.
-            If Not IsNumeric(DatenZeile) Then
-                DatenZeile = InputBox("Bitte nur die Ziffer für den betreffenden Messkanal eingeben.")
+            If Not IsNumeric(KanalEingabe) Then
+                KanalEingabe = InputBox("Bitte nur die Ziffer für den betreffenden Messkanal eingeben.")
             End If
 
-            If Not IsNumeric(DatenZeile) Then      ' Fehlermeldung: no-numeric!!!
+            If Not IsNumeric(KanalEingabe) Then      ' Fehlermeldung: no-numeric!!!
                 MessageBox.Show("Falsche Eingabe! Die manuelle Anpassung wird abgebrochen.")
                 lblÜberschrift.ForeColor = Color.FromKnownColor(KnownColor.ControlText)
                 Exit Sub                    ' Kanalauswahl steht also außer Diskussion!
@@ -582,15 +577,15 @@ Partial Public Class frmÜbersicht
             ' CInt rounds halves to even, so "2.5" selects channel 2. The number is not
             ' range-checked against the settings collections; an out-of-range index throws and
             ' cancels the edit below.
-            DatenZeile = CInt(DatenZeile)
+            KanalEingabe = CInt(KanalEingabe)
 
             ' Cancelling an InputBox returns "", which is stored as given for the name. A start that
             ' is no date or a number of channels that is no number cancels the whole edit: the
             ' settings are read back as saved.
             Try
-                My.Settings.ProbenName(CInt(DatenZeile)) = InputBox("Geben Sie bitte die Bezeichnung für die Probe an Kanal " & DatenZeile & " ein.")
+                My.Settings.ProbenName(CInt(KanalEingabe)) = InputBox("Geben Sie bitte die Bezeichnung für die Probe an Kanal " & KanalEingabe & " ein.")
                 ' ProbenEnde holds the start plus ten days, as starteMessreihe stores it.
-                My.Settings.ProbenEnde(CInt(DatenZeile)) = CDate(InputBox("Geben Sie bitte den Startzeitpunkt für die Messwertaufnahme an Kanal " & DatenZeile & " im Format ""TT.MM.JJJJ hh:mm"" ein.")).AddDays(10)
+                My.Settings.ProbenEnde(CInt(KanalEingabe)) = CDate(InputBox("Geben Sie bitte den Startzeitpunkt für die Messwertaufnahme an Kanal " & KanalEingabe & " im Format ""TT.MM.JJJJ hh:mm"" ein.")).AddDays(10)
                 My.Settings.AktiveKanäle = CInt(InputBox("Wieviele Kanäle sind aktuell aktiv? Bitte geben Sie nur die entsprechende Ziffer ein."))
 
                 My.Settings.Save()

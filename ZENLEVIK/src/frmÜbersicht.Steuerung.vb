@@ -7,19 +7,18 @@ Partial Public Class frmÜbersicht
     Inherits System.Windows.Forms.Form
 
     Public Sub anZeige(ByVal ID As Short, ByVal ButtonText As String)
-        For Each rechteck As Control In pnlGesamt.Controls("pnlKanal" & ID).Controls
+        For Each einControl As Control In pnlGesamt.Controls("pnlKanal" & ID).Controls
             ' Channel controls are visible only when the button text is the start text.
-            rechteck.Visible = CBool(IIf(ButtonText = ÜSichtBTNStart, True, False))
+            einControl.Visible = (ButtonText = ÜSichtBTNStart)
         Next
-        Dim aktiv As Boolean = CBool(IIf(My.Settings.AbSchluss(ID) = "0" Or My.Settings.AbSchluss(ID) = "", True, False))
         With pnlGesamt.Controls("pnlKanal" & ID)
-            .BackColor = CType(IIf(ButtonText = ÜSichtBTNStart, Color.LightYellow, Color.Ivory), Color)
+            .BackColor = IIf(ButtonText = ÜSichtBTNStart, Color.LightYellow, Color.Ivory)
             .Controls("lblAlarm" & ID).Visible = False
             .Controls("lblKanal" & ID).Visible = True
             .Controls("btnStart" & ID).Visible = True
             ' The button label follows ProbenName: a channel with a sample name shows Stop.
-            .Controls("btnStart" & ID).Text = CStr(IIf(My.Settings.ProbenName(ID) = "", ÜSichtBTNStart, ÜSichtBTNStop))
-            .Controls("lblKanal" & ID).Enabled = CBool(IIf(ButtonText = ÜSichtBTNStart, True, False))
+            .Controls("btnStart" & ID).Text = IIf(My.Settings.ProbenName(ID) = "", ÜSichtBTNStart, ÜSichtBTNStop)
+            .Controls("lblKanal" & ID).Enabled = (ButtonText = ÜSichtBTNStart)
         End With
 
     End Sub
@@ -131,7 +130,7 @@ Partial Public Class frmÜbersicht
         ' Refuses to open the history until three storage intervals have passed since the start,
         ' which is ProbenEnde minus 10 days. With SpeicherIntervall 5, the history is blocked for
         ' the first 15 minutes.
-        If Vergleich.AddMinutes(CDbl(My.Settings.SpeicherIntervall * 3)) > Now Then
+        If Vergleich.AddMinutes(My.Settings.SpeicherIntervall * 3) > Now Then
             MessageBox.Show(ÜSichtKanalDpplKlickFehlerText, ÜSichtKanalDpplKlickFehlerCaption, _
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.ResumeLayout()
@@ -139,11 +138,9 @@ Partial Public Class frmÜbersicht
         End If
         ' KanalZeiger tells the history form which channel to show, so it must be set before Show.
         KanalZeiger = ID
-        Dim neuForm As New Form
-        neuForm = frmVerlauf
-        neuForm.MdiParent = frmHintergrund
-        neuForm.Show()
-        neuForm.SuspendLayout()
+        frmVerlauf.MdiParent = frmHintergrund
+        frmVerlauf.Show()
+        frmVerlauf.SuspendLayout()
         Me.Close()
     End Sub
 
@@ -222,7 +219,7 @@ Partial Public Class frmÜbersicht
         'seit dem letzten Versuch verstrichen ist
         If My.Settings.AutoUpdate Then
             ' UpdateIntervall is counted in days from the last attempt.
-            If CDate(My.Settings.letzterUpdateVersuch.AddDays(CDbl(My.Settings.UpdateIntervall))) < Now Then
+            If My.Settings.letzterUpdateVersuch.AddDays(My.Settings.UpdateIntervall) < Now Then
                 ' Only within 01:05, and only when the seconds are a multiple of 10. Setting
                 ' letzterUpdateVersuch afterwards stops further attempts until UpdateIntervall
                 ' days have passed.
@@ -326,8 +323,8 @@ Partial Public Class frmÜbersicht
         For iCounter As Short = 1 To 8
             If Alarm(iCounter) Then
                 pnlGesamt.Controls("pnlKanal" & iCounter).Controls("lblAlarm" & iCounter).Text =
-                    CStr(IIf(pnlGesamt.Controls("pnlKanal" & iCounter).Controls(
-                        "lblAlarm" & iCounter).Text = "!", "", "!"))
+                    IIf(pnlGesamt.Controls("pnlKanal" & iCounter).Controls(
+                        "lblAlarm" & iCounter).Text = "!", "", "!")
             End If
         Next
     End Sub

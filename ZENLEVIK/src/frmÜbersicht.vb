@@ -1,16 +1,3 @@
-Imports System
-Imports System.Drawing.Image
-Imports System.Drawing.Drawing2D
-Imports System.Drawing.Imaging
-Imports System.Drawing.Text
-Imports vb = Microsoft.VisualBasic
-Imports System.IO.Ports
-Imports Microsoft.Win32
-Imports Shell32
-
-Imports PdfSharp
-Imports PdfSharp.Drawing
-
 Partial Public Class frmÜbersicht
     Inherits System.Windows.Forms.Form
 
@@ -18,10 +5,6 @@ Partial Public Class frmÜbersicht
     Private tagesWechsel As Boolean = False
     Dim abBruch As Boolean = False
     Private ZeitZähler As Integer = 0
-    ''' <summary>
-    ''' In Visual Basic (8) is the upper bound, so this array and the two below each hold nine
-    ''' entries, indices 0 to 8.
-    ''' </summary>
     Private AbleseWert(8) As Decimal
     Private Alarm(8) As Boolean
 
@@ -49,8 +32,6 @@ Partial Public Class frmÜbersicht
                 components.Dispose()
             End If
         Finally
-            ' Sits in Finally so the base form's cleanup still runs even if disposing the
-            ' components throws.
             MyBase.Dispose(disposing)
         End Try
     End Sub

@@ -313,7 +313,7 @@ Public Class Verlauf
     End Sub
 
     <Fact>
-    Public Sub Button2_DrucktProtokollVonKanal1UndLegtBildAb()
+    Public Sub ProtokollKanal1_DrucktProtokollVonKanal1UndLegtBildAb()
         Kanalreihe("VerlaufProt")
         Dim ordner As String = Einstellungen.SpeicherPfad.Replace("\", "/") & "/"
         File.Delete(ordner & "VerlaufProt_P.jpg")
@@ -323,8 +323,8 @@ Public Class Verlauf
         Dialogknopf("OK")
         Dialogknopf("OK")
         Ausführen(Sub()
-                      Formulare.frmÜbersicht.Button2.PerformClick()
-                      Formulare.frmÜbersicht.Button2.PerformClick()
+                      Formulare.frmÜbersicht.btnProtokollKanal1.PerformClick()
+                      Formulare.frmÜbersicht.btnProtokollKanal1.PerformClick()
                   End Sub)
         Assert.True(File.Exists(ordner & "VerlaufProt_P.jpg"))
         Assert.True(File.Exists(ordner & "VerlaufProt_1.jpg"))
@@ -336,7 +336,7 @@ Public Class Verlauf
         Einstellungen.MaxZeitPunkt(1) = ""
         Einstellungen.MaxTemp(1) = ""
         Dialogknopf("OK")
-        Ausführen(Sub() Formulare.frmÜbersicht.Button2.PerformClick())
+        Ausführen(Sub() Formulare.frmÜbersicht.btnProtokollKanal1.PerformClick())
         Assert.Equal({"595 841", "595 841", "595 841"}, Ausdrucke(seit, 3))
     End Sub
 End Class
