@@ -1,7 +1,7 @@
 Imports System.Net.NetworkInformation
 
 Module Globale
-    Public pfad As String = System.Windows.Forms.Application.StartupPath.ToString        ' aktuellen Arbeitspfad ermitteln
+    Public pfad As String = System.Windows.Forms.Application.StartupPath        ' aktuellen Arbeitspfad ermitteln
     Public KanalZeiger As Short
 
     ' ich mache hier jetzt aus dieser Konstanten eine Variable, die ermittelt wird aus Solltemp und Max-Temp-Raum:

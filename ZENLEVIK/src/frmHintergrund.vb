@@ -8,7 +8,6 @@ Public Class frmHintergrund
 
     Dim ladeVorgang As Boolean = False
 
-    Dim hilfsPfad As System.IO.FileInfo = New System.IO.FileInfo(System.Reflection.Assembly.GetExecutingAssembly.Location)
     Private meinPfad As String = My.Application.Info.DirectoryPath
 
     Private TopMostZähler As Byte = 0
@@ -62,8 +61,6 @@ Public Class frmHintergrund
             My.Settings.Save()
         End If
 
-        Dim hilfe As Form = New Form
-
         Pfade()
         AddHandler tsmUpdateVerfügbar.TextBox.DoubleClick, AddressOf tsmUpdateVerfügbar_DoubleClick
 
@@ -87,20 +84,18 @@ Public Class frmHintergrund
 
             My.Settings.AktiveKanäle = 0
 
-            Dim suchLösung As String = My.Resources.ZENLEVIK.HintNeuStartText
-            MessageBox.Show(suchLösung, My.Resources.ZENLEVIK.HintNeuStartCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-
-            hilfe = frmSetup
+            Dim Meldung As String = My.Resources.ZENLEVIK.HintNeuStartText
+            MessageBox.Show(Meldung, My.Resources.ZENLEVIK.HintNeuStartCaption, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
 
             'Einstellungen noch nicht gemacht oder vollendet 
-            If hilfe.ShowDialog = DialogResult.OK Then
+            If frmSetup.ShowDialog = DialogResult.OK Then
                 My.Settings.NeuStart = False
 
 
             Else
 
-                suchLösung = My.Resources.ZENLEVIK.HintEinstAbbruchText
-                MessageBox.Show(suchLösung, My.Resources.ZENLEVIK.HintEinstAbbruchCaption)
+                Meldung = My.Resources.ZENLEVIK.HintEinstAbbruchText
+                MessageBox.Show(Meldung, My.Resources.ZENLEVIK.HintEinstAbbruchCaption)
                 End
 
             End If
@@ -109,10 +104,9 @@ Public Class frmHintergrund
 
         End If
 
-        Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoaming)
-        Dim config2 As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
+        Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.PerUserRoamingAndLocal)
 
-        My.Settings.UserConfig = config2.FilePath.Remove(config2.FilePath.LastIndexOf(IO.Path.DirectorySeparatorChar))
+        My.Settings.UserConfig = config.FilePath.Remove(config.FilePath.LastIndexOf(IO.Path.DirectorySeparatorChar))
 
         If My.Settings.Sprache <> "" Then
 
@@ -121,9 +115,8 @@ Public Class frmHintergrund
 
         Else ' Slebststart, wenn schon Einstellungen gemacht wurden
 
-            hilfe = frmÜbersicht
-            hilfe.MdiParent = Me
-            hilfe.Show()
+            frmÜbersicht.MdiParent = Me
+            frmÜbersicht.Show()
             Globale.HintergrundGeLaden = True
             'Laufenden Verlauf markieren
             tsmDe.Image = My.Resources.ZENLEVIK.de_1
@@ -291,15 +284,13 @@ Public Class frmHintergrund
         ExternDatei = dlgDateiPfad.FileName
         KanalZeiger = 0
 
-        Dim hilfe As Form = New Form
-        hilfe = frmVerlauf
-        hilfe.MdiParent = Me
+        frmVerlauf.MdiParent = Me
 
         'Übersicht schließen
         If ÜSichtOffen Then frmÜbersicht.Close()
 
         'frmVerlauf neu anzeigen
-        hilfe.Show()
+        frmVerlauf.Show()
 
     End Sub
 
@@ -465,11 +456,11 @@ Public Class frmHintergrund
         meineHilfe.HelpNamespace = meinPfad & "\" & idiom & ".chm"
         If Not System.IO.File.Exists(meineHilfe.HelpNamespace) Then meineHilfe.HelpNamespace = meinPfad & "\en.chm"
 
-        Dim hilfe As Form = New Form
-        If aktForm Then hilfe = frmVerlauf Else hilfe = frmÜbersicht
+        Dim neueAnsicht As Form
+        If aktForm Then neueAnsicht = frmVerlauf Else neueAnsicht = frmÜbersicht
 
-        hilfe.MdiParent = Me
-        hilfe.Show()
+        neueAnsicht.MdiParent = Me
+        neueAnsicht.Show()
 
     End Sub
 
@@ -478,10 +469,10 @@ Public Class frmHintergrund
         Me.Text = My.Resources.ZENLEVIK.HintergrundText
 
         'Testen ob gestartet wurde, um Textelemente ohne Daten anzuzeigen
-        Dim hilfe As String = My.Settings.AnwendungsTitel
+        Dim Titel As String = My.Settings.AnwendungsTitel
         Dim hilfsspeicher As String = Me.Text
 
-        If hilfe <> "" Then Me.Text = "|> " & hilfe & " <|  " & hilfsspeicher
+        If Titel <> "" Then Me.Text = "|> " & Titel & " <|  " & hilfsspeicher
         mnuDatei.Text = My.Resources.ZENLEVIK.MenüDatei
         mnuNeu.Text = My.Resources.ZENLEVIK.mnuNeu
         mnuÖffnen.Text = My.Resources.ZENLEVIK.mnuÖffnen
@@ -693,9 +684,9 @@ Public Class frmHintergrund
 
         Try
 
-            Dim akonto As String = My.Settings.UpdateServer & "version.txt"
+            Dim versionUrl As String = My.Settings.UpdateServer & "version.txt"
 
-            If GetFileRequest(akonto, aktVersion) = True Then 'wenn die Version auf dem Server abweicht
+            If GetFileRequest(versionUrl, aktVersion) = True Then 'wenn die Version auf dem Server abweicht
 
                 tsmSepUpdateVerfügbar.Visible = True
                 tsmUpdateVerfügbar.Visible = True

@@ -9,8 +9,8 @@ Public Class frmNeu
     Private Sub frmNeu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ID = KanalZeiger
         ' On a direct start the channel is fixed, so the choice is locked.
-        lblFrage.Enabled = IIf(DirektStart, False, True)
-        cboKanalWahl.Enabled = IIf(DirektStart, False, True)
+        lblFrage.Enabled = Not DirektStart
+        cboKanalWahl.Enabled = Not DirektStart
         For a As Byte = 1 To 8
             ' Only channels without a sample name are offered as free.
             If My.Settings.ProbenName.Item(a) = "" Then cboKanalWahl.Items.Add(My.Resources.ZENLEVIK.NeuKanal & " " & a)

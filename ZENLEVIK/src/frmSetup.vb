@@ -11,7 +11,6 @@ Public Class frmSetup
     Dim geLaden As Boolean = False
     Dim SchnittStelle As String = ""
     Public logFile As String = My.Application.Info.DirectoryPath & "\settings\ereignisse_" & Format(Today, "yyMM") & ".lgf"
-    Dim AutoSetupCState As Boolean = False
     Dim AusDruckCState As Boolean = False
     Dim DeltaTAbbruchCState As Boolean = False
     Dim SystemStartCState As Boolean = False
@@ -38,7 +37,7 @@ Public Class frmSetup
             Try
                 With SerialPort1
                     .PortName = portname
-                    .ReadTimeout = Integer.Parse(500)
+                    .ReadTimeout = 500
                     .Open()
                     .Write("(xy)")
                     ' etwas warten, bis die Antwort verarbeitet wurde. 
@@ -65,7 +64,6 @@ Public Class frmSetup
         ' A stored interval of 0 counts as unset and shows as 30 minutes.
         cboSpeicherIntervall.Text = IIf(My.Settings.SpeicherIntervall = 0, "30", My.Settings.SpeicherIntervall)
         cboComPort.Enabled = Not My.Settings.AutoComPort
-        AutoSetupCState = My.Settings.AutoComPort
         'Drucker
         Dim oPrintDocument As New PrintDocument()
         Dim StandardDrucker As String = ""
@@ -97,10 +95,10 @@ Public Class frmSetup
         'wenn ein Kanal aktiviert ist, kann das Speicherintervall nicht verändert werden 08.01.2019
         If My.Settings.AktiveKanäle > 0 Then cboSpeicherIntervall.Enabled = False
         numLaborTemp.Value = My.Settings.LaborTemp
-        ' This snapshot is compared at 566 to tell whether the user edited the title.
+        ' This snapshot is compared on saving to tell whether the user edited the title.
         titelText = txtTitel.Text
-        ' TextAnzeige runs after the settings are applied, so its combo text at 510 replaces the
-        ' one set at 467.
+        ' TextAnzeige runs after the settings are applied, so its combo text replaces the one set
+        ' above.
         TextAnzeige()
         ' This is set last, so the change handlers ignore the values filled in during load.
         geLaden = True
@@ -140,11 +138,8 @@ Public Class frmSetup
             End If
         End If
         Me.Close()
-        Dim frm As New Form
-
-        frm = frmÜbersicht
-        frm.MdiParent = frmHintergrund
-        frm.Show()
+        frmÜbersicht.MdiParent = frmHintergrund
+        frmÜbersicht.Show()
     End Sub
 
     Private Sub txtSpeicherPfad_TextChanged(sender As Object, e As EventArgs) Handles txtSpeicherPfad.TextChanged
@@ -174,7 +169,7 @@ Public Class frmSetup
         ' Empty text or the placeholder is stored as "COM1".
         My.Settings.ComPort = IIf(cboComPort.Text = "" Or cboComPort.Text = My.Resources.ZENLEVIK.EinstcboComPortText, "COM1", cboComPort.Text)
         ' The combo is disabled only after a successful auto search, so this stores whether auto
-        ' detection applies. Load reverses it at 472.
+        ' detection applies. Load reverses it.
         My.Settings.AutoComPort = Not cboComPort.Enabled
         My.Settings.SpeicherPfad = txtSpeicherPfad.Text
         ' If the path is empty or invalid, Create throws, and CInt throws on non-numeric text typed
@@ -211,11 +206,8 @@ Public Class frmSetup
         If instanzÄnderung Then MessageBox.Show(My.Resources.ZENLEVIK.SetupReStartMultiInstanz)
         ' End stops the process right after the message, so frmÜbersicht is not shown.
         If instanzÄnderung Then End
-        Dim frm As New Form
-
-        frm = frmÜbersicht
-        frm.MdiParent = frmHintergrund
-        frm.Show()
+        frmÜbersicht.MdiParent = frmHintergrund
+        frmÜbersicht.Show()
     End Sub
 
     Private Sub cboComPort_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboComPort.SelectedIndexChanged
@@ -247,7 +239,7 @@ Public Class frmSetup
             Try
                 With SerialPort1
                     .PortName = portname
-                    .ReadTimeout = Integer.Parse(500)
+                    .ReadTimeout = 500
                     .Open()
                     .Write("(xy)")
                     ' etwas warten, bis die Antwort verarbeitet wurde. 
@@ -265,7 +257,7 @@ Public Class frmSetup
         If SchnittStelle = "" Then
             MessageBox.Show(My.Resources.ZENLEVIK.SetupAutoComErrorText, My.Resources.ZENLEVIK.SetupAutoComErrorCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
             cboComPort.Enabled = True
-            ' Saving an empty combo stores "COM1" (see 568).
+            ' Saving an empty combo stores "COM1".
             cboComPort.Text = ""
         Else
             cboComPort.Text = SchnittStelle

@@ -3,7 +3,7 @@ Option Explicit On
 Public Class frmSprachWahl
     Private idiom As String
 
-    Private Sub rdbDE_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdb_de.CheckedChanged, rdb_en.CheckedChanged, rdb_fr.CheckedChanged, rdb_es.CheckedChanged, rdb_it.CheckedChanged, rdb_zh.CheckedChanged
+    Private Sub rdb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdb_de.CheckedChanged, rdb_en.CheckedChanged, rdb_fr.CheckedChanged, rdb_es.CheckedChanged, rdb_it.CheckedChanged, rdb_zh.CheckedChanged
         ' The language code is the part of the control name after "_", so "rdb_fr" gives "fr";
         ' renaming a flag control changes its code.
         idiom = Split(sender.name, "_")(1)

@@ -1,8 +1,6 @@
 Option Explicit On
 Imports System.IO
 Imports System.Drawing.Printing
-Imports Microsoft
-Imports System.Runtime.InteropServices
 Imports System.Drawing
 ''' <summary>
 ''' Chart form for one sample. It reads the log file in DatenLesen, shows the peak temperature, the
@@ -21,7 +19,6 @@ Public Class frmVerlauf
     Private LadeVorgang As Boolean = False
     Private dateiGeladen As Boolean = False
     Private aktDrucker As String = My.Settings.Drucker
-    Private s As String
     Private mImage As Image = My.Resources.mBitmap
     Private SpeicherProblem As Boolean = False
     Private gBreite As Single
@@ -125,11 +122,11 @@ Public Class frmVerlauf
         lblAuftrNummer.Left = 120 - (lblAuftrNummer.Width / 2)
         ' This runs after DatenLesen, which may already have filled the numbers from an external
         ' file. The rows stay hidden only when their text is empty.
-        txtAuftrNummer.Visible = IIf(txtAuftrNummer.Text = "", False, True)
+        txtAuftrNummer.Visible = txtAuftrNummer.Text <> ""
         lblAuftrNummer.Visible = txtAuftrNummer.Visible
         lblFühlerNummer.Text = My.Resources.VerlLblFühlerNummer
         lblFühlerNummer.Left = 120 - (lblFühlerNummer.Width / 2)
-        txtFühlerNummer.Visible = IIf(txtFühlerNummer.Text = "", False, True)
+        txtFühlerNummer.Visible = txtFühlerNummer.Text <> ""
         lblFühlerNummer.Visible = txtFühlerNummer.Visible
         lblMaxTemp.Text = My.Resources.VerlLblMaxTemp
         lblMaxTemp.Left = 120 - (lblMaxTemp.Width / 2)
@@ -160,10 +157,8 @@ Public Class frmVerlauf
     ''' </summary>
     Private Sub frmVerlauf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         If e.KeyChar = "O" Or e.KeyChar = "o" Then
-            Dim frm As Form = New Form
-            frm = frmSetup
             Me.Hide()
-            frm.Show()
+            frmSetup.Show()
         End If
     End Sub
     ''' <summary>
@@ -179,8 +174,8 @@ Public Class frmVerlauf
         Dim ZeilenZaehler As Integer = 0
         Dim Ergebnis As DialogResult
         Dim Gelesen As StreamReader
-        Dim hilfsString1 As String
-        Dim hilfsString2 As String
+        Dim Auftragsnummer As String
+        Dim Fühlernummer As String
         '1. Vorbereitung
         If ID < 1 Or My.Settings.ProbenName(ID) <> "" Then
             dateiName = My.Settings.ProbenName(ID) & ".xls"
@@ -225,8 +220,8 @@ Public Class frmVerlauf
             ' Lines without column 4 or 5 make the index throw, and the strings then stay Nothing.
             ' VB compares Nothing as equal to "", so step 5 treats them as empty.
             Try
-                hilfsString1 = CStr(IIf(IsNothing(DatenZeile(1).Split(vbTab)(4)), "", DatenZeile(1).Split(vbTab)(4)))
-                hilfsString2 = CStr(IIf(IsNothing(DatenZeile(1).Split(vbTab)(5)), "", DatenZeile(1).Split(vbTab)(5)))
+                Auftragsnummer = CStr(IIf(IsNothing(DatenZeile(1).Split(vbTab)(4)), "", DatenZeile(1).Split(vbTab)(4)))
+                Fühlernummer = CStr(IIf(IsNothing(DatenZeile(1).Split(vbTab)(5)), "", DatenZeile(1).Split(vbTab)(5)))
             Catch ex As Exception
             End Try
             '4. Lauftemperatur(en) ermitteln
@@ -235,21 +230,21 @@ Public Class frmVerlauf
             While ZeilenZaehler <= ArrayEnde
                 If IsNothing(DatenZeile(ZeilenZaehler)) = False Then
                     Dim Zeit As String = DatenZeile(ZeilenZaehler).Split(vbTab)(1)
-                    Dim Doppelpunkt As String = Zeit.Split(":")(0)
+                    Dim Stunde As String = Zeit.Split(":")(0)
                     ' A one-digit hour gives a seven-character time ("7:05:00"), a two-digit hour
                     ' gives eight characters ("07:05:00").
-                    Dim Stelle As Integer = IIf(Doppelpunkt.Count = 1, 7, 8)
-                    Dim hilf As DateTime = CDate(Zeit.Substring(0, Stelle))
+                    Dim Stelle As Integer = IIf(Stunde.Count = 1, 7, 8)
+                    Dim Uhrzeit As DateTime = CDate(Zeit.Substring(0, Stelle))
                     If Zeit.Count > 8 Then
                         ' Turns a 12-hour reading into 24-hour time using the suffix after the
                         ' time and its space. "3:15:00 p.m." becomes 15:15 and "12:40:00 a.m."
                         ' becomes 00:40. Only the time of day is kept later, so the day that
                         ' AddHours rolls over does not matter.
-                        If (Zeit.Substring(Stelle + 1) = "p.m.") And Not (Hour(hilf) = 12) Then hilf = hilf.AddHours(12)
-                        If (Zeit.Substring(Stelle + 1) = "a.m.") And (Hour(hilf) = 12) Then hilf = hilf.AddHours(12)
+                        If (Zeit.Substring(Stelle + 1) = "p.m.") And Not (Hour(Uhrzeit) = 12) Then Uhrzeit = Uhrzeit.AddHours(12)
+                        If (Zeit.Substring(Stelle + 1) = "a.m.") And (Hour(Uhrzeit) = 12) Then Uhrzeit = Uhrzeit.AddHours(12)
                     End If
                     MessDatum(ZeilenZaehler) = CDate(DatenZeile(ZeilenZaehler).Split(vbTab)(0))
-                    MessZeit(ZeilenZaehler) = CDate(hilf)
+                    MessZeit(ZeilenZaehler) = Uhrzeit
                     MessWert(ZeilenZaehler) = CDec(DatenZeile(ZeilenZaehler).Split(vbTab)(2))
                     ' Only a strictly higher value replaces the peak, so among equal maxima the
                     ' earliest reading is kept.
@@ -270,17 +265,17 @@ Public Class frmVerlauf
             Zeitpunkt = CDate(Format(MessDatum(maxZeit), "d") & " " & Format(MessZeit(maxZeit), "T"))
             gesamtZeit = (Zeitpunkt - CDate(Format(MessDatum(1), "d") & " " & Format(MessZeit(1), "T")))
             'Auftrags- und Prüfnummer auslesen
-            If hilfsString1 <> "" Then
-                hilfsString1 = hilfsString1.TrimStart(" ")
+            If Auftragsnummer <> "" Then
+                Auftragsnummer = Auftragsnummer.TrimStart(" ")
                 lblAuftrNummer.Visible = True
                 txtAuftrNummer.Visible = True
-                txtAuftrNummer.Text = hilfsString1
+                txtAuftrNummer.Text = Auftragsnummer
             End If
-            If hilfsString2 <> "" Then
-                hilfsString2 = hilfsString2.TrimStart(" ")
+            If Fühlernummer <> "" Then
+                Fühlernummer = Fühlernummer.TrimStart(" ")
                 lblFühlerNummer.Visible = True
                 txtFühlerNummer.Visible = True
-                txtFühlerNummer.Text = hilfsString2
+                txtFühlerNummer.Text = Fühlernummer
             End If
         Else
             ' For a logger channel, the peak stored in the settings wins if it is higher than
@@ -316,7 +311,7 @@ Public Class frmVerlauf
         ' on the first paint after that.
         If LadeVorgang = True Then Exit Sub
         pnlGrafik.Visible = True
-        Dim Hintergrund As Pen = New Pen(Color.FromArgb(CType(227, Byte), CType(227, Byte), CType(227, Byte)), 1)
+        Dim Hintergrund As Pen = New Pen(Color.FromArgb(227, 227, 227), 1)
         For i As Integer = 5 To Me.Height - 1 Step 5
             e.Graphics.DrawLine(Hintergrund, -10, i, Me.Width + 20, i)
         Next
@@ -342,10 +337,8 @@ Public Class frmVerlauf
     ''' <remarks></remarks>
     Private Sub Schließen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmnuSchließen.Click, btnSchließen.Click
         If ÜSichtOffen = False Then
-            Dim frm As Form = New Form
-            frm = frmÜbersicht
-            frm.MdiParent = frmHintergrund
-            frm.Show()
+            frmÜbersicht.MdiParent = frmHintergrund
+            frmÜbersicht.Show()
         End If
         Me.SuspendLayout()
         Me.Close()
@@ -494,9 +487,9 @@ Public Class frmVerlauf
     Private Function DateiVorhanden(ByVal fileName As String) As String
         If System.IO.File.Exists(fileName) Then
             Dim Entscheidung As DialogResult = System.Windows.Forms.MessageBox.Show("Die Datei " & fileName & " existiert bereits. Möchten Sie sie überschreiben?" & vbCrLf & vbCrLf & "Um die Datei zu überschrieben, klicken Sie ""Ja""," & vbCrLf & "um einen neuen Dateinamen zu vergeben, klicken Sie ""Nein""." & vbCrLf & "Klicken Sie ""Abbrechen"", um den Vorgang abzubrechen.", "Datei bereits vorhanden!", System.Windows.Forms.MessageBoxButtons.YesNoCancel, System.Windows.Forms.MessageBoxIcon.Warning)
-            If Entscheidung = vbCancel Then
+            If Entscheidung = DialogResult.Cancel Then
                 fileName = ""
-            ElseIf Entscheidung = vbNo Then
+            ElseIf Entscheidung = DialogResult.No Then
                 Dim neuName As String = dateiName.Split(".")(0)
                 Dim eingabeName As String = InputBox("Geben Sie hier einen neuen Dateinamen ein." & vbCrLf & "Die Endung "".pdf"" wird automatisch angefügt.", "Neuer Dateiname", neuName)
                 ' A cancelled prompt returns "", which cancels the export.
@@ -816,38 +809,38 @@ Public Class frmVerlauf
         g.ResetTransform()
     End Sub
     Private Sub ZeichneHilfsLinien(ByVal g As Graphics, ByVal screen As Boolean)
-        Dim mirkoPen As Pen = New Pen(Color.LightGray, 0.5)
+        Dim LinienStift As Pen = New Pen(Color.LightGray, 0.5)
         For i As Int16 = 1 To 9
             ' With an English UI the grid lines stop earlier. This leaves room for the longer
             ' grade labels, which ZeichneRottegradLinien moves left to match.
             If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then
                 If screen Then
-                    g.DrawLine(mirkoPen, 0, i * dHöhe / -10, dBreite - 200, i * dHöhe / -10)
+                    g.DrawLine(LinienStift, 0, i * dHöhe / -10, dBreite - 200, i * dHöhe / -10)
                 Else
-                    g.DrawLine(mirkoPen, 0, i * (-60), 760, i * (-60))
+                    g.DrawLine(LinienStift, 0, i * (-60), 760, i * (-60))
                 End If
             Else
                 If screen Then
-                    g.DrawLine(mirkoPen, 0, i * dHöhe / -10, dBreite - 90, i * dHöhe / -10)
+                    g.DrawLine(LinienStift, 0, i * dHöhe / -10, dBreite - 90, i * dHöhe / -10)
                 Else
-                    g.DrawLine(mirkoPen, 0, i * (-60), 870, i * (-60))
+                    g.DrawLine(LinienStift, 0, i * (-60), 870, i * (-60))
                 End If
             End If
         Next
         ' Lighter half-step lines sit half a step (5 °C, 30 units on paper) from each main line.
-        mirkoPen = New Pen(Color.FromArgb(CType(230, Byte), CType(230, Byte), CType(230, Byte)), 0.25)
+        LinienStift = New Pen(Color.FromArgb(230, 230, 230), 0.25)
         For i As Int16 = 1 To 10
             If My.Application.UICulture.Name = "en-US" Or My.Application.UICulture.Name = "en" Then
                 If screen Then
-                    g.DrawLine(mirkoPen, 0, i * dHöhe / -10 + dHöhe / 20, dBreite - 200, i * dHöhe / -10 + dHöhe / 20)
+                    g.DrawLine(LinienStift, 0, i * dHöhe / -10 + dHöhe / 20, dBreite - 200, i * dHöhe / -10 + dHöhe / 20)
                 Else
-                    g.DrawLine(mirkoPen, 0, i * (-60) + 30, 760, i * (-60) + 30)
+                    g.DrawLine(LinienStift, 0, i * (-60) + 30, 760, i * (-60) + 30)
                 End If
             Else
                 If screen Then
-                    g.DrawLine(mirkoPen, 0, i * dHöhe / -10 + dHöhe / 20, dBreite - 90, i * dHöhe / -10 + dHöhe / 20)
+                    g.DrawLine(LinienStift, 0, i * dHöhe / -10 + dHöhe / 20, dBreite - 90, i * dHöhe / -10 + dHöhe / 20)
                 Else
-                    g.DrawLine(mirkoPen, 0, i * (-60) + 30, 870, i * (-60) + 30)
+                    g.DrawLine(LinienStift, 0, i * (-60) + 30, 870, i * (-60) + 30)
                 End If
             End If
         Next

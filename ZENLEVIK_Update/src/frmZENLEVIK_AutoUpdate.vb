@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Diagnostics
 
 Public Class frmZENLEVIK_AutoUpdate
-    Dim pfad As String = My.Application.Info.DirectoryPath.ToString & Path.DirectorySeparatorChar
+    Dim pfad As String = My.Application.Info.DirectoryPath & Path.DirectorySeparatorChar
     Dim geStartet As Boolean = False
 
     Private Sub frmZENLEVIK_AutoUpdate_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -25,7 +25,6 @@ Public Class frmZENLEVIK_AutoUpdate
                 Me.lblAnzeige.Text = IIf(geStartet = True, "Bitte haben Sie einen Moment Geduld während das Update durchgeführt wird.", "Klicken Sie ""Start"", um den Updatevorgang zu starten.")
 
             Case "en-EN"
-                Me.lblAnzeige.Text = "Please wait a moment - update in progress."
                 Me.lblAnzeige.Text = IIf(geStartet = True, "Please wait a moment - update in progress.", "Press ""Start"" to start the update-process.")
 
             Case "fr-FR"
