@@ -188,8 +188,7 @@ Public Class frmSetup
             Exit Sub
         End Try
         My.Settings.NeuStart = False
-        ' CheckState maps to the Boolean setting as Unchecked 0 -> False and Checked 1 -> True.
-        My.Settings.AusdruckAmEnde = chkAusdruckAmEnde.CheckState
+        My.Settings.AusdruckAmEnde = chkAusdruckAmEnde.Checked
         My.Settings.Drucker = cboDrucker.Text
         My.Settings.GrafikFormat = cboGrafikFormat.Text
         My.Settings.AbbruchBeiDeltaT = chkAbbruchBeiDeltaT.Checked
@@ -197,7 +196,7 @@ Public Class frmSetup
         My.Settings.EinzelInstanz = chkEinzelInstanz.Checked
         ' This write comes last, so the stored title is always the text box content.
         My.Settings.AnwendungsTitel = txtTitel.Text
-        My.Settings.AutoUpdate = chkAutoUpdate.CheckState
+        My.Settings.AutoUpdate = chkAutoUpdate.Checked
         ' The Run entry is rewritten on every save, not only when the box changed.
         LoadOnStartup(chkSystemStart.Checked)
         My.Settings.LaborTemp = numLaborTemp.Value

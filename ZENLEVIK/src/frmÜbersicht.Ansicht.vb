@@ -1,6 +1,4 @@
 Partial Public Class frmÜbersicht
-    Inherits System.Windows.Forms.Form
-
     ''' <summary>
     ''' Load sets this flag to True as its last step; it is cleared here so it is True only while
     ''' the overview is open.

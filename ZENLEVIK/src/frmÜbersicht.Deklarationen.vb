@@ -1,7 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmÜbersicht
-    Inherits System.Windows.Forms.Form
-
 #Region "Formular- und Steuerelement-Deklarationen"
 
     Private components As System.ComponentModel.IContainer

@@ -1,6 +1,4 @@
 Partial Class frmÜbersicht
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents txtvorrRG3 As System.Windows.Forms.TextBox
     Friend WithEvents lblMaxTemp3 As System.Windows.Forms.Label
     Friend WithEvents txtMaxTemp3 As System.Windows.Forms.TextBox

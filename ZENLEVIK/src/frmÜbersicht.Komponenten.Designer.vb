@@ -1,6 +1,4 @@
 Partial Class frmÜbersicht
-    Inherits System.Windows.Forms.Form
-
     Friend WithEvents picUELogo As System.Windows.Forms.PictureBox
     Friend WithEvents tmrZeit As System.Windows.Forms.Timer
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip

@@ -1,8 +1,6 @@
 Imports System.IO
 
 Partial Public Class frmÜbersicht
-    Inherits System.Windows.Forms.Form
-
     Public Sub starteMessreihe(ByVal ID As Short)
         DirektStart = True
         ' The channel's settings are cleared and saved before the dialog opens. A cancelled start

@@ -2,8 +2,6 @@ Imports System.IO
 
 
 Partial Public Class frmÜbersicht
-    Inherits System.Windows.Forms.Form
-
     ' DIE DRUCKPROZEDUR:
 
 

@@ -4,8 +4,6 @@ Imports System.IO
 Imports System.Reflection
 
 Partial Public Class frmÜbersicht
-    Inherits System.Windows.Forms.Form
-
     Public Sub anZeige(ByVal ID As Short, ByVal ButtonText As String)
         For Each einControl As Control In pnlGesamt.Controls("pnlKanal" & ID).Controls
             ' Channel controls are visible only when the button text is the start text.

@@ -1,6 +1,4 @@
 Partial Public Class frmÜbersicht
-    Inherits System.Windows.Forms.Form
-
     Private geLaden As Boolean = False
     Private tagesWechsel As Boolean = False
     Dim abBruch As Boolean = False
