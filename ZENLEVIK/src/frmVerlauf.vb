@@ -85,7 +85,7 @@ Public Class frmVerlauf
         pnlGrafik.Visible = False
         Me.SuspendLayout()
         If externeDaten = False Then
-            Me.Text = My.Resources.VerlText & CStr(KanalZeiger)
+            Me.Text = My.Resources.VerlText & KanalZeiger
             txtAuftrNummer.Text = My.Settings.AuftragsNummer(KanalZeiger)
             txtFühlerNummer.Text = My.Settings.MessFühlerNr(KanalZeiger)
         End If
@@ -293,7 +293,7 @@ Public Class frmVerlauf
         txtMaxTemp.Text = CStr(maxTemp)
         txtTage.Text = CStr(gesamtZeit.Days)
         ' Hours are not padded but minutes are: 6 h 5 min shows as "6:05".
-        txtZeit.Text = CStr(gesamtZeit.Hours) & ":" & Format(gesamtZeit.Minutes, "00")
+        txtZeit.Text = gesamtZeit.Hours & ":" & Format(gesamtZeit.Minutes, "00")
         lblRG.Text = My.Resources.VerlLBLRGText & " " & frmÜbersicht.RotteGrad(maxTemp)
         Invalidate()
         ' Resets the external-file flag so the next chart opened reads a channel from the settings

@@ -302,8 +302,8 @@ Partial Public Class frmÜbersicht
                     ' use the current culture's short date and long time formats.
                     sw.WriteLine(Format(Now, "d") & vbTab & _
                                  Format(Now, "T") & vbTab & _
-                                 CStr(MaxValueThisTime) & vbTab & _
-                                 CStr(My.Settings.SpeicherIntervall) & vbTab & " " & _
+                                 MaxValueThisTime & vbTab & _
+                                 My.Settings.SpeicherIntervall & vbTab & " " & _
                                  My.Settings.AuftragsNummer(n) & vbTab & " " & _
                                  My.Settings.MessFühlerNr(n) & vbTab & _
                                  My.Settings.AbbruchBeiDeltaT)
